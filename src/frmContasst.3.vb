@@ -1,0 +1,425 @@
+Imports System.IO
+Partial Public Class frmContasst
+    Inherits System.Windows.Forms.Form
+
+    Public Sub loadContestData(ByVal sFileName As String)
+        On Error GoTo ferror
+        Dim s As String
+        Dim iFn As Integer
+        Dim rc As Integer
+        Dim iRc As Integer
+        Dim sTmp As String
+        Dim rTmp As Single
+        ' Reset first so that a missing file leaves the record count at zero.
+        TOT_REC_COUNT = 0
+        '
+        If FileExists(sFileName) Then
+            '
+            iFn = FreeFile
+            FileOpen(iFn, sFileName, OpenMode.Input)
+            stContestData.sContest = LineInput(iFn)
+            stContestData.iYear = LineInput(iFn)
+            stContestData.sMonth = LineInput(iFn)
+            stContestData.iBand = LineInput(iFn)
+            stContestData.iFixed = LineInput(iFn)
+            stContestData.iSingleOp = LineInput(iFn)
+            stContestData.sCategory = LineInput(iFn)
+            stContestData.iMoltCfg = LineInput(iFn)
+            stContestData.sLocation = LineInput(iFn)
+            stContestData.sProvince = LineInput(iFn)
+            stContestData.sASL = LineInput(iFn)
+            stContestData.sRxTx = LineInput(iFn)
+            stContestData.lWatt = LineInput(iFn)
+            stContestData.sAntena = LineInput(iFn)
+            stContestData.sOperators = LineInput(iFn)
+            stContestData.rEndMolt = LineInput(iFn)
+            ' A stored multiplier below 1 is raised to 1, so a value of 0 or less read from the
+            ' file is never kept.
+            If CType(stContestData.rEndMolt, Single) < 1 Then
+                stContestData.rEndMolt = 1
+            End If
+
+            stContestData.sContLocator = LineInput(iFn)
+            '
+            sTmp = LineInput(iFn)
+            sTmp = LineInput(iFn)
+            sTmp = LineInput(iFn)
+            sTmp = LineInput(iFn)
+            sTmp = LineInput(iFn)
+            sTmp = LineInput(iFn)
+            rTmp = LineInput(iFn)
+            '
+            ' Carica la struttura dei QSO
+            For rc = 0 To MAX_REC
+                ' Reading stops at end of file; slots past the last stored record are not touched
+                ' here.
+                If (Not EOF(iFn)) Then
+                    Input(iFn, stContest(rc).iQSONum)
+                    Input(iFn, stContest(rc).sRSTd)
+                    Input(iFn, stContest(rc).sDate)
+                    Input(iFn, stContest(rc).sTime)
+                    Input(iFn, stContest(rc).sMhz)
+                    Input(iFn, stContest(rc).sMode)
+                    Input(iFn, stContest(rc).sCall)
+                    Input(iFn, stContest(rc).sRST)
+                    Input(iFn, stContest(rc).iProg)
+                    Input(iFn, stContest(rc).sLocat)
+                    Input(iFn, stContest(rc).sMolt)
+                    Input(iFn, stContest(rc).lQRB)
+                    Input(iFn, stContest(rc).lQRBTot)
+                    Input(iFn, stContest(rc).sNote)
+                End If
+            Next
+            ' The active count comes from iCalcolaRecordAttivi over the whole array, not from the
+            ' number of rows read.
+            TOT_REC_COUNT = iCalcolaRecordAttivi(stContest)
+            FileClose(iFn)
+        End If
+        Exit Sub
+ferror:
+        MsgBox("Errore /  Function : LoadContestData")
+    End Sub
+    '
+    Public Sub SaveContestData(ByVal sFileName As String, ByVal iForce As Integer)
+        On Error GoTo ferror
+        Dim s As String
+        Dim iFn As Integer
+        Dim rc As Integer
+        Dim TmpStr As String
+        '
+        If Trim(sFileName) = "" Then
+            MsgBox("ATTENZIONE ! Nessun file di log definito.", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        '
+        If iSaved = 0 Or iForce Then
+            Me.Cursor = Cursors.WaitCursor
+            iFn = FreeFile()
+            FileOpen(iFn, sFileName, OpenMode.Output)
+            ' Intestazione file
+            PrintLine(iFn, stContestData.sContest)
+            PrintLine(iFn, stContestData.iYear)
+            PrintLine(iFn, stContestData.sMonth)
+            PrintLine(iFn, stContestData.iBand)
+            PrintLine(iFn, stContestData.iFixed)
+            PrintLine(iFn, stContestData.iSingleOp)
+            PrintLine(iFn, stContestData.sCategory)
+            PrintLine(iFn, stContestData.iMoltCfg)
+            PrintLine(iFn, stContestData.sLocation)
+            PrintLine(iFn, stContestData.sProvince)
+            PrintLine(iFn, stContestData.sASL)
+            PrintLine(iFn, stContestData.sRxTx)
+            PrintLine(iFn, stContestData.lWatt)
+            PrintLine(iFn, stContestData.sAntena)
+            PrintLine(iFn, stContestData.sOperators)
+            ' Str leaves a leading space for positive numbers, and any comma is turned into a dot
+            ' before the value is written back as a header line.
+            TmpStr = Str(stContestData.rEndMolt)
+            rc = ifSearchAndReplace(TmpStr, ",", ".")
+            PrintLine(iFn, TmpStr)
+            PrintLine(iFn, stContestData.sContLocator)
+            ' These six empty lines and the "6.0" line must stay in step with the seven LineInput
+            ' calls that skip them on load, or every later header field and record will shift.
+            PrintLine(iFn, "")
+            PrintLine(iFn, "")
+            PrintLine(iFn, "")
+            PrintLine(iFn, "")
+            PrintLine(iFn, "")
+            PrintLine(iFn, "")
+            PrintLine(iFn, "6.0")
+            ' Salva la struttura dei QSO
+            TOT_REC_COUNT = iCalcolaRecordAttivi(stContest)
+            ' Only the first TOT_REC_COUNT records are written, one line each: thirteen
+            ' comma-terminated fields, then the note, in the same order loadContestData reads
+            ' them.
+            For rc = 0 To TOT_REC_COUNT - 1
+                Print(iFn, stContest(rc).iQSONum & ",")
+                Print(iFn, stContest(rc).sRSTd & ",")
+                Print(iFn, stContest(rc).sDate & ",")
+                Print(iFn, stContest(rc).sTime & ",")
+                Print(iFn, stContest(rc).sMhz & ",")
+                Print(iFn, stContest(rc).sMode & ",")
+                Print(iFn, stContest(rc).sCall & ",")
+                Print(iFn, stContest(rc).sRST & ",")
+                Print(iFn, stContest(rc).iProg & ",")
+                Print(iFn, stContest(rc).sLocat & ",")
+                Print(iFn, stContest(rc).sMolt & ",")
+                Print(iFn, stContest(rc).lQRB & ",")
+                Print(iFn, stContest(rc).lQRBTot & ",")
+                PrintLine(iFn, stContest(rc).sNote)
+            Next rc
+            FileClose(iFn)
+            iSaved = -1
+            Me.Cursor = Cursors.Default
+        End If
+        Exit Sub
+ferror:
+        MsgBox("Error /Function : SaveContestData")
+    End Sub
+
+    Private Sub grdContest_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdContest.CellLeave
+        ' Stores the cell just left; SetDefault compares these with rowCurrent to act only after
+        ' the call cell is left.
+        colLeave = e.ColumnIndex
+        rowLeave = e.RowIndex
+    End Sub
+
+    Private Sub grdContest_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdContest.CellContentClick
+
+    End Sub
+    ''' <summary>
+    ''' Defaults are filled only when the call cell (column 6) has just been left on the current row
+    ''' and is not blank; cells already filled are never overwritten.
+    ''' </summary>
+    Private Sub SetDefault(ByVal row As DataGridViewRow)
+        ' Setta valori di default
+        If colLeave = 6 And rowLeave = rowCurrent And rowCurrent > 0 And Trim(row.Cells(6).Value) <> "" Then
+            ' Progressivo QSO
+            If Trim(row.Cells(0).Value) = "" Then
+                ' Later rows copy from the previous record, and the QSO number is the previous
+                ' number plus 1.
+                row.Cells(0).Value = stContest(rowCurrent - 1).iQSONum + 1
+            End If
+            ' RST Inviato
+            If Trim(row.Cells(1).Value) = "" Then
+                row.Cells(1).Value = stContest(rowCurrent - 1).sRSTd
+            End If
+            ' Data
+            If Trim(row.Cells(2).Value) = "" Then
+                row.Cells(2).Value = stContest(rowCurrent - 1).sDate
+            End If
+            ' Ora
+            If Trim(row.Cells(3).Value) = "" Then
+                If stPreference.iAutoHour <> 0 Then
+                    row.Cells(3).Value = ComputeUtcTime()
+                Else
+                    row.Cells(3).Value = stContest(rowCurrent - 1).sTime
+                End If
+            End If
+
+            ' Mhz
+            If Trim(row.Cells(4).Value) = "" Then
+                row.Cells(4).Value = stContest(rowCurrent - 1).sMhz
+            End If
+            ' Mode
+            If Trim(row.Cells(5).Value) = "" Then
+                row.Cells(5).Value = stContest(rowCurrent - 1).sMode
+            End If
+            ' RST Ricevuto
+            If Trim(row.Cells(7).Value) = "" Then
+                row.Cells(7).Value = stContest(rowCurrent - 1).sRST
+            End If
+            ' Prefisso locator  
+            If Trim(row.Cells(9).Value) = "" Then
+                row.Cells(9).Value = stPreference.sPrefixLoc
+            End If
+
+        End If
+        ' The first row has no previous record, so fixed starting values are used instead.
+        If colLeave = 6 And rowLeave = rowCurrent And rowCurrent = 0 And Trim(row.Cells(6).Value) <> "" Then
+            ' Progressivo QSO
+            If Trim(row.Cells(0).Value) = "" Then
+                row.Cells(0).Value = "1"
+            End If
+            ' Mode
+            If Trim(row.Cells(5).Value) = "" Then
+                ' The mode default is set before the RST is chosen, so an empty mode gives SSB and
+                ' an RST of "59".
+                row.Cells(5).Value = "SSB"
+            End If
+            Dim sRst As String
+            ' RST 
+            If Trim(row.Cells(5).Value) = "CW" Then
+                sRst = "599"
+            Else
+                sRst = "59"
+            End If
+            ' RST Inviato
+            If Trim(row.Cells(1).Value) = "" Then
+                row.Cells(1).Value = sRst
+            End If
+            ' Data
+            If Trim(row.Cells(2).Value) = "" Then
+                row.Cells(2).Value = Format(Now(), "dd-MM-yyyy")
+            End If
+            ' Ora
+            If Trim(row.Cells(3).Value) = "" Then
+                If stPreference.iAutoHour <> 0 Then
+                    row.Cells(3).Value = ComputeUtcTime()
+                Else
+                    row.Cells(3).Value = "00.00"
+                End If
+            End If
+
+            ' Mhz
+            If Trim(row.Cells(4).Value) = "" Then
+                sTmp = ""
+                ' Band 0 gives 144 and band 2 gives 430; any other band leaves the frequency
+                ' empty.
+                Select Case stContestData.iBand
+                    Case 0
+                        sTmp = "144"
+                    Case 2
+                        sTmp = "430"
+                End Select
+                row.Cells(4).Value = sTmp
+            End If
+
+            ' RST Ricevuto
+            If Trim(row.Cells(7).Value) = "" Then
+                row.Cells(7).Value = sRst
+            End If
+            ' Prefisso locator  
+            If Trim(row.Cells(9).Value) = "" Then
+                row.Cells(9).Value = stPreference.sPrefixLoc
+            End If
+        End If
+    End Sub
+    Private Sub DisplayRap(ByVal row As DataGridViewRow)
+        On Error GoTo ferror
+        Dim iLen As Integer
+        Dim sRap As String
+        ' Mostra il rapporto se richiesto
+        If gridIsLoading = False Then
+            If fraRapporto.Visible = True Then
+                lblRptRst.Text = stPreference.sRapRST
+                ' The number is left-padded with zeros and cut to 3 digits below 1000, else 4: 7
+                ' gives "007", 1234 gives "1234".
+                sRap = "0000" & row.Cells(0).Value
+                If Val(row.Cells(0).Value) < 1000 Then
+                    iLen = 3
+
+                Else
+                    iLen = 4
+
+                End If
+                lblRptProg.Text = sRap.Substring(sRap.Length - iLen, iLen)
+                lblRptLoc.Text = stGenData.sLocator
+                lblRptOpz.Text = stPreference.sRapOpz
+            End If
+        End If
+        Exit Sub
+' Any error while filling the report labels is ignored and the labels keep their previous text.
+ferror:
+    End Sub
+    ' Gestione di inizializzazione edit Text dalla griglia SPREAD
+    Private Sub grdContest_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdContest.EditingControlShowing
+        ' Rende maiuscole le colonne testo
+        If TypeOf e.Control Is TextBox Then
+            DirectCast(e.Control, TextBox).CharacterCasing = CharacterCasing.Upper
+        End If
+        If (grdContest.CurrentCell.ColumnIndex = 6 _
+              Or grdContest.CurrentCell.ColumnIndex = 8 _
+              Or grdContest.CurrentCell.ColumnIndex = COL_NOTE _
+              Or grdContest.CurrentCell.ColumnIndex = 9) And Not (e.Control Is Nothing) Then
+            ' Columns 6, 8, 9 and the note column are assumed to edit through a TextBox.
+            Dim ctrTb As TextBox = DirectCast(e.Control, TextBox)
+            ' The editing TextBox can be reused between cells, so the handler is removed before it
+            ' is added to keep a single KeyDown subscription.
+            RemoveHandler ctrTb.KeyDown, AddressOf TextBoxGrid_KeyDown
+            AddHandler ctrTb.KeyDown, New KeyEventHandler(AddressOf TextBoxGrid_KeyDown)
+        End If
+    End Sub
+
+    Private Sub TextBoxGrid_KeyDown(sender As Object, e As KeyEventArgs)
+        If My.Computer.Keyboard.CtrlKeyDown = True Then
+            If e.KeyValue = Keys.F1 Then
+                ' Only Ctrl+F1 moves the current cell to the note column of the current row;
+                ' Ctrl+F2 and Ctrl+F3 only call PosizionaSuColonna.
+                grdContest.CurrentCell = grdContest.Rows(rowCurrent).Cells(COL_NOTE)
+                PosizionaSuColonna(COL_NOTE)
+                Call GetFormHlpLog(0, False)
+                e.Handled = True
+            End If
+            If e.KeyValue = Keys.F2 Then
+                PosizionaSuColonna(COL_NOTE)
+                Call GetFormHlpLog(1, False)
+                e.Handled = True
+            End If
+            If e.KeyValue = Keys.F3 Then
+                PosizionaSuColonna(COL_NOTE)
+                Call GetFormHlpLog(2, False)
+                e.Handled = True
+            End If
+        End If
+        ' F5 works with or without Ctrl.
+        If e.KeyCode = Keys.F5 Then
+            ClearTimeERiposiziona()
+            e.Handled = True
+        End If
+    End Sub
+    Private Sub AssegnaArray(ByVal rowIndex As Integer, ByVal row As DataGridViewRow)
+        ' Nothing is copied while the grid is loading, so filling the grid does not write back
+        ' into stContest.
+        If gridIsLoading = False Then
+            stContest(rowIndex).iQSONum = Val(row.Cells(0).Value)
+            stContest(rowIndex).sRSTd = row.Cells(1).Value
+            stContest(rowIndex).sDate = row.Cells(2).Value
+            stContest(rowIndex).sTime = row.Cells(3).Value
+            stContest(rowIndex).sMhz = row.Cells(4).Value
+            stContest(rowIndex).sMode = row.Cells(5).Value
+            stContest(rowIndex).sCall = row.Cells(6).Value
+            stContest(rowIndex).sRST = row.Cells(7).Value
+            ' Se il numero progressivo e' vuoto lo mette a '0'
+            If IsNumeric(row.Cells(8).Value) Then
+                stContest(rowIndex).iProg = Val(row.Cells(8).Value)
+            Else
+                stContest(rowIndex).iProg = 0
+                row.Cells(8).Value = 0
+            End If
+            stContest(rowIndex).sLocat = row.Cells(9).Value
+            stContest(rowIndex).sMolt = row.Cells(COL_MOLT).Value
+            stContest(rowIndex).lQRB = Val(row.Cells(COL_QRB).Value)
+            stContest(rowIndex).lQRBTot = Val(row.Cells(COL_QRBTOT).Value)
+            stContest(rowIndex).sNote = row.Cells(COL_NOTE).Value
+        End If
+
+    End Sub
+    Private Sub ComputeAzimut(ByVal sDXLoc As String, ByVal row As DataGridViewRow)
+        Dim sCall As String = ""
+        Dim x1 As Single
+        Dim x2 As Single
+        Dim y1 As Single
+        Dim y2 As Single
+        If gridIsLoading = False Then
+            If row IsNot Nothing Then
+                sCall = Trim(row.Cells(6).Value)
+            End If
+
+            If Trim(sDXLoc) <> "" And fraAzimut.Visible = True Then
+                txtAntQsoLocator.Text = UCase(sDXLoc)
+                Dim sDE As String
+                Dim sDX As String
+                sDE = UCase(stGenData.sLocator)
+                sDX = UCase(sDXLoc)
+                LocatorToXY((sDE), y1, 0, 0)
+                LocatorToXY((sDX), y2, 0, 0)
+                ' Bearings are computed only when neither LocatorToXY result equals 1; otherwise
+                ' x1 and x2 stay 0 and 0° is shown.
+                If y1 <> 1 And y2 <> 1 Then
+                    ' x1 is the bearing from the own locator to the other station, and x2 is the
+                    ' reverse bearing.
+                    CalcolaAzimut(sDE, sDX, x1)
+                    CalcolaAzimut(sDX, sDE, x2)
+                End If
+                txtAntMyAzimut.Text = x1 & ChrW(176)
+                txtAntMyLocator.Text = stGenData.sLocator
+                txtAntMyCall.Text = stGenData.sCall
+                If sCall <> "" Then
+                    txtAntQsoCall.Text = sCall
+                Else
+                    ' With no call in the row, the other station is shown as "St. DX".
+                    txtAntQsoCall.Text = "St. DX"
+                End If
+                txtAntQsoAzimut.Text = x2 & ChrW(176)
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub SalvaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalvaToolStripMenuItem.Click
+        Salva(-1)
+    End Sub
+End Class
