@@ -10,7 +10,7 @@ Partial Class frmContasst
         Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmContasst))
-        Me.grdContest = New System.Windows.Forms.DataGridView()
+        Me.grdContest = New DataGridViewWindows()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.menuFile = New System.Windows.Forms.ToolStripMenuItem()
         Me.NuovoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
