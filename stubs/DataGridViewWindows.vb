@@ -17,7 +17,7 @@ Public Class DataGridViewWindows
             Dim cella As DataGridViewCell = CurrentCell
             If cella IsNot Nothing AndAlso rowIndex <> cella.RowIndex AndAlso cella.RowIndex < Rows.Count Then
                 If Not EndEdit() Then Return False
-                OnRowValidated(New DataGridViewCellEventArgs(cella.ColumnIndex, cella.RowIndex))
+                If cella.RowIndex <> NewRowIndex Then OnRowValidated(New DataGridViewCellEventArgs(cella.ColumnIndex, cella.RowIndex))
             End If
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         Finally
