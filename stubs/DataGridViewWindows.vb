@@ -15,7 +15,8 @@ Public Class DataGridViewWindows
         iLivello = iLivello + 1
         Try
             Dim cella As DataGridViewCell = CurrentCell
-            If cella IsNot Nothing AndAlso rowIndex <> cella.RowIndex AndAlso cella.RowIndex < Rows.Count Then
+            ' a move to no cell is the grid being emptied, which validates nothing
+            If cella IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex <> cella.RowIndex AndAlso cella.RowIndex < Rows.Count Then
                 If Not EndEdit() Then Return False
                 If cella.RowIndex <> NewRowIndex Then OnRowValidated(New DataGridViewCellEventArgs(cella.ColumnIndex, cella.RowIndex))
             End If

@@ -70,4 +70,12 @@ Friend Module Ambiente
         f.grdContest.EditingControl.Text = valore
         f.grdContest.NotifyCurrentCellDirty(True)
     End Sub
+
+    ' An "Edit PRG" for the preferences: a script that appends the file it is given to sTraccia.
+    Public Function EditorCheRegistra(ByVal sTraccia As String) As String
+        Dim sScript As String = logDataPath & "editor.sh"
+        File.WriteAllText(sScript, "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & sTraccia & "'" & vbLf)
+        Process.Start("chmod", "+x " & sScript).WaitForExit()
+        Return sScript
+    End Function
 End Module

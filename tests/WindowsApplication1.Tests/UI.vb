@@ -26,6 +26,8 @@ Friend Module UI
         Dim errore As ExceptionDispatchInfo = Nothing
         ctlUI.Invoke(New MethodInvoker(Sub()
                                            Try
+                                               ' the regional settings the program expects (README: LANG=it_IT.UTF-8)
+                                               Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
                                                passo()
                                            Catch ex As Exception
                                                errore = ExceptionDispatchInfo.Capture(ex)
