@@ -698,7 +698,7 @@ ferror:
     Public Function SearchInHelplogByCall(ByVal sCall As String, ByVal risultati() As HelpLoglightType, ByVal iMatch As Integer) As Boolean
         Dim iFn As Integer
         Dim n As Integer = 0
-        Dim rec As HelpLoglightType
+        Dim rec As New HelpLoglightType
         Dim sCerca, sTrovato As String
         Dim bOk As Boolean
         sCerca = UCase(Trim(sCall))
@@ -747,11 +747,17 @@ ferror:
         My.Forms.frmView.ShowDialog()
     End Sub
 
-    ' Apre il programma di posta con un messaggio preparato (nessun indirizzo noto).
+    ' Apre il programma di posta con un messaggio preparato (nessun indirizzo noto); sotto Linux
+    ' con xdg-open, perche' l'apertura per associazione di Mono non trova il programma.
     Public Sub InviaSegnalazione()
         Dim sOggetto As String = "Segnalazione CONTEST Assist versione 6.0 - " & Trim(stGenData.sCall)
+        Dim sMail As String = "mailto:?subject=" & Uri.EscapeDataString(sOggetto) & "&body=" & Uri.EscapeDataString("Descrivere qui il problema o il suggerimento.")
         Try
-            Process.Start("mailto:?subject=" & Uri.EscapeDataString(sOggetto) & "&body=" & Uri.EscapeDataString("Descrivere qui il problema o il suggerimento."))
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start(New ProcessStartInfo("xdg-open", sMail) With {.UseShellExecute = False})
+            Else
+                Process.Start(sMail)
+            End If
         Catch
             MsgBox("Impossibile aprire il programma di posta.", MsgBoxStyle.Exclamation)
         End Try
