@@ -323,22 +323,22 @@ ferror:
 
     Private Sub TextBoxGrid_KeyDown(sender As Object, e As KeyEventArgs)
         If My.Computer.Keyboard.CtrlKeyDown = True Then
-            If e.KeyValue = Keys.F1 Then
+            If e.KeyCode = Keys.F1 Then
                 ' Only Ctrl+F1 moves the current cell to the note column of the current row;
                 ' Ctrl+F2 and Ctrl+F3 only call PosizionaSuColonna.
                 grdContest.CurrentCell = grdContest.Rows(rowCurrent).Cells(COL_NOTE)
                 PosizionaSuColonna(COL_NOTE)
-                Call GetFormHlpLog(0, False)
+                Call GetFormHlpLog(0, True)
                 e.Handled = True
             End If
-            If e.KeyValue = Keys.F2 Then
+            If e.KeyCode = Keys.F2 Then
                 PosizionaSuColonna(COL_NOTE)
-                Call GetFormHlpLog(1, False)
+                Call GetFormHlpLog(1, True)
                 e.Handled = True
             End If
-            If e.KeyValue = Keys.F3 Then
+            If e.KeyCode = Keys.F3 Then
                 PosizionaSuColonna(COL_NOTE)
-                Call GetFormHlpLog(2, False)
+                Call GetFormHlpLog(2, True)
                 e.Handled = True
             End If
         End If

@@ -511,7 +511,7 @@ Partial Public Class frmContasst
         Dim iKey As Integer : Dim ii As Integer
 
 
-        iKey = e.KeyValue
+        iKey = e.KeyCode
         If My.Computer.Keyboard.CtrlKeyDown Then
             If iKey = 112 Then 'ctrl+F1
                 GetFormHlpLog(0)
