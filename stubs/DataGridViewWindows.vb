@@ -15,7 +15,7 @@ Public Class DataGridViewWindows
         iLivello = iLivello + 1
         Try
             Dim cella As DataGridViewCell = CurrentCell
-            ' a move to no cell is the grid being emptied, which validates nothing
+            ' una mossa verso nessuna cella e' la griglia che si svuota: non si valida nulla
             If cella IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex <> cella.RowIndex AndAlso cella.RowIndex < Rows.Count Then
                 If Not EndEdit() Then Return False
                 If cella.RowIndex <> NewRowIndex Then OnRowValidated(New DataGridViewCellEventArgs(cella.ColumnIndex, cella.RowIndex))
