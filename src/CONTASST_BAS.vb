@@ -146,39 +146,14 @@ Module CONTASST_BAS
     End Sub
 
     ''' <summary>
-    ''' Legge una chiave dal file di settings ([sezione], chiave=valore); sezione o chiave mancanti
-    ''' danno il default.
+    ''' Indice della riga "chiave=valore" della sezione nel file di settings, -1 se manca; in
+    ''' iFineSezione l'indice dopo l'ultima riga della sezione (-1 se la sezione manca).
     ''' </summary>
-    Public Function leggiParametroFileProperty(ByVal sSezione As String, ByVal sChiave As String, ByVal sDefault As String) As String
+    Private Function iRigaChiave(ByVal righe As IList(Of String), ByVal sSezione As String, ByVal sChiave As String, ByRef iFineSezione As Integer) As Integer
         Dim sSezCorrente As String = ""
-        Dim sRiga As String
-        Dim i As Integer
-        leggiParametroFileProperty = sDefault
-        If Not FileExists(sIniFileName) Then Exit Function
-        For Each sRiga In File.ReadAllLines(sIniFileName)
-            sRiga = Trim(sRiga)
-            If Left(sRiga, 1) = "[" And Right(sRiga, 1) = "]" Then
-                sSezCorrente = Mid(sRiga, 2, Len(sRiga) - 2)
-            ElseIf StrComp(sSezCorrente, sSezione, CompareMethod.Text) = 0 Then
-                i = InStr(sRiga, "=")
-                If i > 0 AndAlso StrComp(Trim(Left(sRiga, i - 1)), sChiave, CompareMethod.Text) = 0 Then
-                    Return Trim(Mid(sRiga, i + 1))
-                End If
-            End If
-        Next
-    End Function
-
-    ''' <summary>
-    ''' Scrive una chiave nel file di settings: la sostituisce se c'e', altrimenti la aggiunge in
-    ''' fondo alla sua sezione (creata se manca).
-    ''' </summary>
-    Public Sub scriviParametroFileProperty(ByVal sSezione As String, ByVal sChiave As String, ByVal sValore As String)
-        Dim righe As New List(Of String)
-        Dim sSezCorrente As String = ""
-        Dim iFineSezione As Integer = -1
         Dim i, j As Integer
         Dim sRiga As String
-        If FileExists(sIniFileName) Then righe.AddRange(File.ReadAllLines(sIniFileName))
+        iFineSezione = -1
         For i = 0 To righe.Count - 1
             sRiga = Trim(righe(i))
             If Left(sRiga, 1) = "[" And Right(sRiga, 1) = "]" Then
@@ -186,19 +161,41 @@ Module CONTASST_BAS
                 If StrComp(sSezCorrente, sSezione, CompareMethod.Text) = 0 Then iFineSezione = i + 1
             ElseIf StrComp(sSezCorrente, sSezione, CompareMethod.Text) = 0 Then
                 j = InStr(sRiga, "=")
-                If j > 0 AndAlso StrComp(Trim(Left(sRiga, j - 1)), sChiave, CompareMethod.Text) = 0 Then
-                    righe(i) = sChiave & "=" & sValore
-                    File.WriteAllLines(sIniFileName, righe)
-                    Exit Sub
-                End If
+                If j > 0 AndAlso StrComp(Trim(Left(sRiga, j - 1)), sChiave, CompareMethod.Text) = 0 Then Return i
                 If sRiga <> "" Then iFineSezione = i + 1
             End If
         Next
-        If iFineSezione < 0 Then
-            righe.Add("[" & sSezione & "]")
-            iFineSezione = righe.Count
+        Return -1
+    End Function
+
+    ' Legge una chiave dal file di settings ([sezione], chiave=valore); sezione o chiave mancanti
+    ' danno il default.
+    Public Function leggiParametroFileProperty(ByVal sSezione As String, ByVal sChiave As String, ByVal sDefault As String) As String
+        Dim righe() As String
+        Dim i, iFineSezione As Integer
+        leggiParametroFileProperty = sDefault
+        If Not FileExists(sIniFileName) Then Exit Function
+        righe = File.ReadAllLines(sIniFileName)
+        i = iRigaChiave(righe, sSezione, sChiave, iFineSezione)
+        If i >= 0 Then leggiParametroFileProperty = Trim(Mid(righe(i), InStr(righe(i), "=") + 1))
+    End Function
+
+    ' Scrive una chiave nel file di settings: la sostituisce se c'e', altrimenti la aggiunge in
+    ' fondo alla sua sezione (creata se manca).
+    Public Sub scriviParametroFileProperty(ByVal sSezione As String, ByVal sChiave As String, ByVal sValore As String)
+        Dim righe As New List(Of String)
+        Dim i, iFineSezione As Integer
+        If FileExists(sIniFileName) Then righe.AddRange(File.ReadAllLines(sIniFileName))
+        i = iRigaChiave(righe, sSezione, sChiave, iFineSezione)
+        If i >= 0 Then
+            righe(i) = sChiave & "=" & sValore
+        Else
+            If iFineSezione < 0 Then
+                righe.Add("[" & sSezione & "]")
+                iFineSezione = righe.Count
+            End If
+            righe.Insert(iFineSezione, sChiave & "=" & sValore)
         End If
-        righe.Insert(iFineSezione, sChiave & "=" & sValore)
         File.WriteAllLines(sIniFileName, righe)
     End Sub
 
@@ -483,13 +480,11 @@ Module CONTASST_BAS
     Public Function ifCountSquare(ByVal iOpz As Integer) As Integer
         Dim quadratoni As New List(Of String)
         Dim aggiuntivi As New List(Of String)
-        Dim i, iRet As Integer
-        Dim x, y As Double
+        Dim i As Integer
         Dim s As String
         For i = 0 To iCalcolaRecordAttivi(stContest) - 1
-            LocatorToXY(stContest(i).sLocat, iRet, x, y)
-            s = UCase(Left(Trim(stContest(i).sLocat), 4))
-            If iRet = 0 And Not quadratoni.Contains(s) Then quadratoni.Add(s)
+            s = sfQuadratone(stContest(i).sLocat)
+            If s <> "" And Not quadratoni.Contains(s) Then quadratoni.Add(s)
             s = UCase(Trim(stContest(i).sMolt))
             If s <> "" And Not aggiuntivi.Contains(s) Then aggiuntivi.Add(s)
         Next
@@ -499,6 +494,14 @@ Module CONTASST_BAS
             Case 2 : ifCountSquare = quadratoni.Count + aggiuntivi.Count
             Case Else : ifCountSquare = 0
         End Select
+    End Function
+
+    ' Il quadratone (primi 4 caratteri) di un locatore valido, "" se non valido.
+    Private Function sfQuadratone(ByVal sLoc As String) As String
+        Dim iRet As Integer
+        Dim x, y As Double
+        LocatorToXY(sLoc, iRet, x, y)
+        If iRet = 0 Then sfQuadratone = UCase(Left(Trim(sLoc), 4)) Else sfQuadratone = ""
     End Function
 
     ' -1 quando un record attivo ha una nota, altrimenti 0.
@@ -564,14 +567,12 @@ Module CONTASST_BAS
     ''' </summary>
     Public Function ifManageLogForREG1TEST(ByVal stLog() As ContestLOGType, ByVal iSquares As Integer) As Integer
         Dim quadratoni As New List(Of String)
-        Dim i, iRet As Integer
-        Dim x, y As Double
+        Dim i As Integer
         Dim s As String
         For i = 0 To UBound(stLog)
             If Trim(stLog(i).sCall) = "" Then Exit For
-            LocatorToXY(stLog(i).sLocat, iRet, x, y)
-            s = UCase(Left(Trim(stLog(i).sLocat), 4))
-            If iRet = 0 And quadratoni.Count < iSquares And Not quadratoni.Contains(s) Then
+            s = sfQuadratone(stLog(i).sLocat)
+            If s <> "" And quadratoni.Count < iSquares And Not quadratoni.Contains(s) Then
                 quadratoni.Add(s)
                 stLog(i).sMolt = "N"
             Else
