@@ -218,7 +218,8 @@ Module CONTASST_BAS
     ' I flag valgono -1 (colonna editabile, opzione attiva) o 0.
     Public Sub ReadPreference()
         Const S As String = "Preference"
-        stPreference.iAutoHour = Val(leggiParametroFileProperty(S, "AutoHour", "0"))
+        ' AutoHour sta in [ExpEDIopt], dove lo legge anche frmExpEDI.ReadOptions
+        stPreference.iAutoHour = Val(leggiParametroFileProperty("ExpEDIopt", "AutoHour", "0"))
         stPreference.iAutoSave = Val(leggiParametroFileProperty(S, "AutoSave", "0"))
         stPreference.iAutoSaveM = Val(leggiParametroFileProperty(S, "AutoSaveM", "5"))
         stPreference.sPrefixLoc = leggiParametroFileProperty(S, "PrefixLoc", "")
@@ -241,7 +242,7 @@ Module CONTASST_BAS
 
     Public Sub WritePreference()
         Const S As String = "Preference"
-        scriviParametroFileProperty(S, "AutoHour", stPreference.iAutoHour)
+        scriviParametroFileProperty("ExpEDIopt", "AutoHour", stPreference.iAutoHour)
         scriviParametroFileProperty(S, "AutoSave", stPreference.iAutoSave)
         scriviParametroFileProperty(S, "AutoSaveM", stPreference.iAutoSaveM)
         scriviParametroFileProperty(S, "PrefixLoc", stPreference.sPrefixLoc)
@@ -444,11 +445,10 @@ Module CONTASST_BAS
 #Region "Log, punteggio ed export"
     ''' <summary>
     ''' Copia in stLog, come testo, ogni record attivo di stContest e rende il punteggio: punti QRB
-    ''' totali x moltiplicatori (almeno 1) x moltiplicatore finale.
+    ''' totali (rQRBTot, calcolato da ReCalculate) x moltiplicatori (almeno 1) x moltiplicatore finale.
     ''' </summary>
     Public Sub ComputeLogGenerico(ByVal stLog() As ContestLOGType, ByRef lScore As Long)
         Dim i, iMolt As Integer
-        Dim rPunti As Double = 0
         TOT_REC_COUNT = iCalcolaRecordAttivi(stContest)
         For i = 0 To TOT_REC_COUNT - 1
             stLog(i).sQSONum = CStr(stContest(i).iQSONum)
@@ -465,11 +465,10 @@ Module CONTASST_BAS
             stLog(i).sQrb = CStr(stContest(i).lQRB)
             stLog(i).sQRBTot = CStr(stContest(i).lQRBTot)
             stLog(i).sNote = stContest(i).sNote
-            rPunti = rPunti + stContest(i).lQRB
         Next
         iMolt = ifCountSquare(0)
         If iMolt < 1 Then iMolt = 1
-        lScore = CLng(rPunti * iMolt * stContestData.rEndMolt)
+        lScore = CLng(rQRBTot * iMolt * stContestData.rEndMolt)
     End Sub
 
     ''' <summary>

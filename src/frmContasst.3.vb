@@ -32,7 +32,7 @@ Partial Public Class frmContasst
             stContestData.lWatt = LineInput(iFn)
             stContestData.sAntena = LineInput(iFn)
             stContestData.sOperators = LineInput(iFn)
-            stContestData.rEndMolt = LineInput(iFn)
+            stContestData.rEndMolt = Val(LineInput(iFn))
             ' A stored multiplier below 1 is raised to 1, so a value of 0 or less read from the
             ' file is never kept.
             If CType(stContestData.rEndMolt, Single) < 1 Then

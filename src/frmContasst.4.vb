@@ -94,6 +94,7 @@ Partial Public Class frmContasst
         gridIsLoading = True
         ClearContestDataAndGrid()
         gridIsLoading = False
+        GetQRBTot()
         ' A freshly cleared contest counts as saved, so opening another file right away gives no
         ' warning.
         iSaved = -1

@@ -1,7 +1,8 @@
 ' STAND-IN: Mono's DataGridView raises neither RowValidated nor UserDeletingRow, and on ending the
 ' edit of the new row it moves the current cell into the next new row in the middle of another
-' move. Under Mono this grid does what the Windows one does for the events frmContasst handles;
-' elsewhere it is the plain DataGridView.
+' move; a click on a row header selects the row without making it current. Under Mono this grid
+' does what the Windows one does for the events frmContasst handles; elsewhere it is the plain
+' DataGridView.
 Public Class DataGridViewWindows
     Inherits DataGridView
 
@@ -25,6 +26,16 @@ Public Class DataGridViewWindows
             iLivello = iLivello - 1
         End Try
     End Function
+
+    ' il clic sull'intestazione di riga rende corrente quella riga, come nel Windows; va fatto prima
+    ' che il Mono selezioni la riga, perche' lasciando la nuova riga il Mono azzera la selezione
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        Dim hti As HitTestInfo = HitTest(e.X, e.Y)
+        If bMono AndAlso hti.Type = DataGridViewHitTestType.RowHeader AndAlso CurrentCell IsNot Nothing AndAlso hti.RowIndex <> CurrentCell.RowIndex Then
+            SetCurrentCellAddressCore(CurrentCell.ColumnIndex, hti.RowIndex, False, False, True)
+        End If
+        MyBase.OnMouseDown(e)
+    End Sub
 
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
         If bMono AndAlso e.KeyCode = Keys.Delete AndAlso AllowUserToDeleteRows AndAlso Not IsCurrentCellInEditMode Then

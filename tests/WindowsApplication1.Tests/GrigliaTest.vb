@@ -72,6 +72,7 @@ Public Class GrigliaTest
                       Assert.Equal(sCurrentContestFileName, f.lblFileCorrente.Text)
                       Assert.Equal(1, f.grdContest.Rows.Count)
                       Assert.Equal(0, iCalcolaRecordAttivi(stContest))
+                      Assert.Equal(0.0!, rQRBTot)
                       Chiudi(f)
                   End Sub)
     End Sub
@@ -107,6 +108,7 @@ Public Class GrigliaTest
                       Dim sFile As String = ScriviContest("salva.gfc", RIGHE_ESEMPIO)
                       Dim f As frmContasst = Avvia(sFile)
                       Vai(f, 0, 13) : Digita(f, "NOTA") : Vai(f, 1, 13)
+                      stContestData.rEndMolt = 1.5
                       f.SalvaToolStripMenuItem.PerformClick()
                       Dim righe() As String = File.ReadAllLines(sFile)
                       Assert.Equal("6.0", righe(23))
@@ -117,7 +119,7 @@ Public Class GrigliaTest
                       f = Avvia(sFile)
                       Assert.Equal("NOTA", Cella(f, 0, 13))
                       Assert.Equal("Contest di prova", stContestData.sContest)
-                      Assert.Equal(1.0!, stContestData.rEndMolt)
+                      Assert.Equal(1.5!, stContestData.rEndMolt)
                       File.Delete(sFile)
                       stPreference.iAutoSaveM = 1
                       iSaved = 0
@@ -136,8 +138,10 @@ Public Class GrigliaTest
                       NuovaCartella()
                       Dim f As frmContasst = Avvia(ScriviContest("cancella.gfc", RIGHE_ESEMPIO))
                       Dim tasto = Sub() GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdContest, {New KeyEventArgs(Keys.Delete)})
-                      Vai(f, 2, 6)
-                      f.grdContest.Rows(2).Selected = True
+                      ' from the new row, as after logging a QSO, a click on the header of row 2
+                      Vai(f, 3, 6)
+                      Dim r As Rectangle = f.grdContest.GetRowDisplayRectangle(2, False)
+                      GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdContest, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0)})
                       iSaved = 0
                       Using m As New Modali()
                           tasto()

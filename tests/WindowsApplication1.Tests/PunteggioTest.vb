@@ -68,6 +68,12 @@ Public Class PunteggioTest
                       Assert.Contains("Moltiplicatori        : 2", righe)
                       Assert.Contains("Moltiplicatore finale : 1", righe)
                       Assert.Contains("PUNTEGGIO             : 2702", righe)
+                      ' a mistyped station locator: no km, no score
+                      stGenData.sLocator = "JN6"
+                      f.FoglioRiepilogativoToolStripMenuItem.PerformClick()
+                      righe = File.ReadAllLines(logDataPath & "LOG.TXT")
+                      Assert.Contains("Km totali             : 0", righe)
+                      Assert.Contains("PUNTEGGIO             : 0", righe)
                       Attendi(Function() File.Exists(sTraccia))
                       Chiudi(f)
                   End Sub)
@@ -79,6 +85,7 @@ Public Class PunteggioTest
                       NuovaCartella()
                       Dim sEdi As String = logDataPath & "contest.edi"
                       Dim f As frmContasst = AvviaSenzaQRB("edi.gfc")
+                      stPreference.iAutoHour = -1 : WritePreference()
                       Using m As New Modali(Sub(d)
                                                 Dim x = CType(d, frmExpEDI)
                                                 x.txtExpFile.Text = sEdi
@@ -107,6 +114,7 @@ Public Class PunteggioTest
                       Assert.Equal("[END;CONTEST Assist by DRARIREN - version 6.0 (User: IK0XYZ)]", righe(i + 4))
                       Assert.Equal(sEdi, leggiParametroFileProperty("ExpEDIopt", "File", ""))
                       Assert.Equal("RM", leggiParametroFileProperty("ExpEDIopt", "CONTEST DI PROVA", ""))
+                      Assert.Equal(-1, stPreference.iAutoHour)
                       Chiudi(f)
                   End Sub)
     End Sub
@@ -159,6 +167,7 @@ Public Class PunteggioTest
             stContest(i).sMolt = dati(i)(2) : stContest(i).lQRB = CLng(dati(i)(3))
         Next
         stContestData.rEndMolt = 1
+        rQRBTot = 1351
     End Sub
 
     <Fact>
