@@ -67,7 +67,7 @@ Module ADIF_BAS
             If lFreq >= 50 And lFreq <= 55 Then sBand = "6m"
             If lFreq >= 144 And lFreq <= 146 Then sBand = "2m"
             If lFreq >= 430 And lFreq <= 460 Then sBand = "70cm"
-            If lFreq >= 900 And lFreq <= 950 Then sBand = "35cm"
+            If lFreq >= 900 And lFreq <= 950 Then sBand = "33cm"
             If lFreq >= 1200 And lFreq <= 1300 Then sBand = "23cm"
             If lFreq >= 2100 And lFreq <= 2400 Then sBand = "13cm"
             If lFreq >= 3000 And lFreq <= 3400 Then sBand = "9cm"

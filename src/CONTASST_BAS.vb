@@ -687,7 +687,7 @@ Module CONTASST_BAS
         AlimentaHelplog = True
         Exit Function
 ferror:
-        FileClose(iFn)
+        ChiudiFile(iFn)
         MsgBox("Errore /  Function : AlimentaHelplog")
     End Function
 

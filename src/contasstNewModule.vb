@@ -31,6 +31,13 @@ Module contasstNewModule
         End Using
     End Function
 
+    ' Chiude i file dati (tutti se non ne e' dato nessuno) da un gestore di errore: se la chiusura
+    ' stessa fallisce (disco pieno) l'errore si ferma qui e non esce dal gestore.
+    Public Sub ChiudiFile(ByVal ParamArray iFn() As Integer)
+        On Error Resume Next
+        FileClose(iFn)
+    End Sub
+
     Public Function addApici(ByVal s As String) As String
         addApici = Chr(34) & s & Chr(34)
     End Function

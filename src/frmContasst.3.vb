@@ -77,6 +77,7 @@ Partial Public Class frmContasst
         End If
         Exit Sub
 ferror:
+        ChiudiFile(iFn)
         MsgBox("Errore /  Function : LoadContestData")
     End Sub
     '
@@ -131,22 +132,22 @@ ferror:
             TOT_REC_COUNT = iCalcolaRecordAttivi(stContest)
             ' Only the first TOT_REC_COUNT records are written, one line each: thirteen
             ' comma-terminated fields, then the note, in the same order loadContestData reads
-            ' them.
+            ' them. Text fields go between double quotes, so Input reads a comma in them back.
             For rc = 0 To TOT_REC_COUNT - 1
                 Print(iFn, stContest(rc).iQSONum & ",")
-                Print(iFn, stContest(rc).sRSTd & ",")
-                Print(iFn, stContest(rc).sDate & ",")
-                Print(iFn, stContest(rc).sTime & ",")
-                Print(iFn, stContest(rc).sMhz & ",")
-                Print(iFn, stContest(rc).sMode & ",")
-                Print(iFn, stContest(rc).sCall & ",")
-                Print(iFn, stContest(rc).sRST & ",")
+                Print(iFn, addApici(stContest(rc).sRSTd) & ",")
+                Print(iFn, addApici(stContest(rc).sDate) & ",")
+                Print(iFn, addApici(stContest(rc).sTime) & ",")
+                Print(iFn, addApici(stContest(rc).sMhz) & ",")
+                Print(iFn, addApici(stContest(rc).sMode) & ",")
+                Print(iFn, addApici(stContest(rc).sCall) & ",")
+                Print(iFn, addApici(stContest(rc).sRST) & ",")
                 Print(iFn, stContest(rc).iProg & ",")
-                Print(iFn, stContest(rc).sLocat & ",")
-                Print(iFn, stContest(rc).sMolt & ",")
+                Print(iFn, addApici(stContest(rc).sLocat) & ",")
+                Print(iFn, addApici(stContest(rc).sMolt) & ",")
                 Print(iFn, stContest(rc).lQRB & ",")
                 Print(iFn, stContest(rc).lQRBTot & ",")
-                PrintLine(iFn, stContest(rc).sNote)
+                PrintLine(iFn, addApici(stContest(rc).sNote))
             Next rc
             FileClose(iFn)
             iSaved = -1
@@ -154,6 +155,8 @@ ferror:
         End If
         Exit Sub
 ferror:
+        ChiudiFile(iFn)
+        Me.Cursor = Cursors.Default
         MsgBox("Error /Function : SaveContestData")
     End Sub
 

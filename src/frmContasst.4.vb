@@ -650,8 +650,9 @@ Partial Public Class frmContasst
         ifTrovato = False
 
         If Not bManageHlp Then Exit Sub
-        ' Call signs of 2 characters or fewer clear the shown results instead of searching.
+        ' Call signs of 2 characters or fewer clear the results instead of searching.
         If Len(Trim(sCallS)) <= 2 Then
+            ReDim risultatoRicercaHlp(COL_QRB - 1)
             ClearOggettiRisultatoRicercaHelpLog()
             Exit Sub
         End If

@@ -112,7 +112,7 @@ Public Class frmExp
     Public Sub executeExportASCII()
 
         ' Any runtime error, including one raised inside the writers, jumps to ErrorHandler, which
-        ' closes the dialog and names the routine.
+        ' closes the file the writer left open, closes the dialog and names the routine.
         On Error GoTo ErrorHandler
 
         Dim uscita As String
@@ -153,6 +153,7 @@ Public Class frmExp
 
         Exit Sub
 ErrorHandler:
+        ChiudiFile()
         Me.Close()
         MsgBox("Errore in ExecuteExportASCII ")
         Exit Sub
@@ -197,6 +198,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        ChiudiFile()
         Me.Close()
         MsgBox("Errore in ExecuteExportCSV ")
         Exit Sub
@@ -243,6 +245,7 @@ ErrorHandler:
 
         Exit Sub
 ErrorHandler:
+        ChiudiFile()
         Me.Close()
         MsgBox("Errore in ExecuteExportADIF ")
         Exit Sub

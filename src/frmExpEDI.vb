@@ -852,7 +852,7 @@ ErrManageManageSquareBonusCalc:
 
             ' The note field is cut to its first 6 characters.
             If chkExportNote.Checked = True Then
-                sNote = Trim(Mid(stContest(i).sNote, 1, 6))
+                sNote = Trim(Mid(stLogExp(i).sNote, 1, 6))
             Else
                 sNote = ""
             End If
@@ -896,8 +896,9 @@ ErrManageManageSquareBonusCalc:
 
 ErrManageExecuteExport:
 
-        ' Closing first triggers FormClosing, which saves the options, and then the generic error
-        ' is shown.
+        ' The export file is closed; closing the form then triggers FormClosing, which saves the
+        ' options, and then the generic error is shown.
+        ChiudiFile(iFileNum)
         Me.Close()
         MsgBox("Errore/ Function : ExecuteExportEDI")
 

@@ -59,9 +59,9 @@ Public Class frmPreference
 
         stPreference.iAutoHour = chkAUTOHOUR.Checked
         stPreference.iAutoSave = chkAUTOSAVE.Checked
-        stPreference.iAutoSaveM = Trim(txtMin.Text)
+        stPreference.iAutoSaveM = Val(Trim(txtMin.Text))
         stPreference.sPrefixLoc = Trim(txtPrefLoc.Text)
-        stPreference.iTZOffset = Trim(txtTZ.Text)
+        stPreference.iTZOffset = Val(Trim(txtTZ.Text))
 
         stPreference.iEDQSO = chkEDQSO.Checked
         stPreference.iEDRSTd = chkEDRSTD.Checked

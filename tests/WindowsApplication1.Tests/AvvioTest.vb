@@ -78,13 +78,19 @@ Public Class AvvioTest
                                            p.chkEDQSO.Checked = False
                                            p.chkAUTOSAVE.Checked = True
                                            p.txtTZ.Text = "15"
-                                           p.OK_Button.PerformClick()
+                                           p.txtMin.Text = ""
+                                           Try
+                                               p.OK_Button.PerformClick()
+                                           Finally
+                                               p.Close() ' an OK that fails leaves the dialog open
+                                           End Try
                                        End Sub)
                           f.PreferenzeToolStripMenuItem.PerformClick()
                       End Using
                       Assert.Equal("0", leggiParametroFileProperty("Preference", "EDQSO", ""))
                       Assert.Equal("-1", leggiParametroFileProperty("Preference", "AutoSave", ""))
                       Assert.Equal("12", leggiParametroFileProperty("Preference", "TZOffset", ""))
+                      Assert.Equal("0", leggiParametroFileProperty("Preference", "AutoSaveM", ""))
                       Assert.True(f.grdContest.Columns(0).ReadOnly)
                       Assert.Equal(Color.LightGray, f.grdContest.Columns(0).DefaultCellStyle.BackColor)
                       Assert.False(f.grdContest.Columns(1).ReadOnly)

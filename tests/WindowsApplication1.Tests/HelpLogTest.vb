@@ -25,12 +25,18 @@ Public Class HelpLogTest
                       Assert.Equal("IK2DEF/P", f.txtHlpcall2.Text)
                       Assert.Equal("", f.txtHlpcall3.Text)
                       Vai(f, 3, 9)
-                      GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdContest, {New KeyEventArgs(Keys.F12)})
+                      Dim f12 = Sub() GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.grdContest, {New KeyEventArgs(Keys.F12)})
+                      f12()
                       Assert.Equal("JN45NM", f.grdContest.Rows(3).Cells(9).Value)
                       f.grdContest.Rows(3).Cells(9).Value = ""
                       f.cmdHlp2.PerformClick()
                       Assert.Equal("JN45NM", f.grdContest.Rows(3).Cells(9).Value)
                       Assert.False(rigaConfermata)
+                      ' a call too short to search clears the results too: F12 then copies nothing
+                      Vai(f, 3, 6) : Digita(f, "I3") : Vai(f, 3, 9)
+                      f.grdContest.Rows(3).Cells(9).Value = ""
+                      f12()
+                      Assert.Equal("", f.grdContest.Rows(3).Cells(9).Value)
                       Chiudi(f)
                   End Sub)
     End Sub

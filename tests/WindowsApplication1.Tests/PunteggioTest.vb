@@ -124,6 +124,7 @@ Public Class PunteggioTest
         UI.Esegui(Sub()
                       NuovaCartella()
                       Dim f As frmContasst = AvviaSenzaQRB("export.gfc")
+                      stContest(2).sMhz = "903"
                       Using m As New Modali(Sub(d)
                                                 Dim x = CType(d, frmExp)
                                                 x.OK_Button.PerformClick()
@@ -149,7 +150,7 @@ Public Class PunteggioTest
                       Assert.StartsWith("""DATA"",""ORA"",""NOMINATIVO"",", csv(0))
                       Assert.Equal("""15/06/2018"",""10.05"",""IZ1ABC"",""59"",""1"",""59"",""12"",""JN45OL"",""SSB"",""144"","""",""472"",""472"",""""", csv(1))
                       Dim adif As String = File.ReadAllText(logDataPath & "log.adif")
-                      For Each campo In {"<EOH>", "<QSO_DATE:8>20180615", "<TIME_ON:4>1005", "<CALL:8>IK2DEF/P", "<BAND:2>2m", "<GRIDSQUARE:6>JN65BM", "<COMMENT:2>RM", "<TX_PWR:3>100"}
+                      For Each campo In {"<EOH>", "<QSO_DATE:8>20180615", "<TIME_ON:4>1005", "<CALL:8>IK2DEF/P", "<BAND:2>2m", "<BAND:4>33cm", "<GRIDSQUARE:6>JN65BM", "<COMMENT:2>RM", "<TX_PWR:3>100"}
                           Assert.Contains(campo, adif)
                       Next
                       Assert.Equal(3, adif.Split({"<EOR>"}, StringSplitOptions.None).Length - 1)
