@@ -148,25 +148,25 @@ Partial Public Class frmContasst
 
         ' - - - titoli colonne - - -
         ' col 0 - QSO Num
-        grdContest.Columns(0).Name = "Prog Dato"
+        grdContest.Columns(COL_QSONUM).Name = "Prog Dato"
         ' col 1 - RST Dato
-        grdContest.Columns(1).Name = "RST Dato"
+        grdContest.Columns(COL_RSTD).Name = "RST Dato"
         ' col 2 - data
-        grdContest.Columns(2).Name = "Data"
+        grdContest.Columns(COL_DATE).Name = "Data"
         ' col 3 - Ora
-        grdContest.Columns(3).Name = "Ora"
+        grdContest.Columns(COL_TIME).Name = "Ora"
         ' col 4 - banda
-        grdContest.Columns(4).Name = "Banda"
+        grdContest.Columns(COL_MHZ).Name = "Banda"
         ' col 5 - modo
-        grdContest.Columns(5).Name = "Modo"
+        grdContest.Columns(COL_MODE).Name = "Modo"
         ' col 6 - call
-        grdContest.Columns(6).Name = "Call"
+        grdContest.Columns(COL_CALL).Name = "Call"
         ' col 7 - RST ricevuto
-        grdContest.Columns(7).Name = "RST ricevuto"
+        grdContest.Columns(COL_RST).Name = "RST ricevuto"
         ' col 8 - Prog ricevuto
-        grdContest.Columns(8).Name = "Prog ricevuto"
+        grdContest.Columns(COL_PROG).Name = "Prog ricevuto"
         ' col 9 - locatore
-        grdContest.Columns(9).Name = "Locatore"
+        grdContest.Columns(COL_LOC).Name = "Locatore"
         ' col - Molt
         grdContest.Columns(COL_MOLT).Name = "FMolt"
         ' col - QRB
@@ -197,22 +197,22 @@ Partial Public Class frmContasst
     ''' ReimpostaColoreColonneEdit undoes this.
     ''' </summary>
     Private Sub ImpostaColoreColonneEdit(ByVal rowc As Integer)
-        grdContest.Rows(rowc).Cells(0).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(1).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(2).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(3).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(4).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(5).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(7).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_QSONUM).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_RSTD).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_DATE).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_TIME).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_MHZ).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_MODE).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_RST).Style.BackColor = Color.LightCoral
         grdContest.Rows(rowc).Cells(COL_MOLT).Style.BackColor = Color.LightCoral
         grdContest.Rows(rowc).Cells(COL_NOTE).Style.BackColor = Color.LightCoral
 
         grdContest.Rows(rowc).Cells(COL_QRB).Style.BackColor = Color.LightCoral
         grdContest.Rows(rowc).Cells(COL_QRBTOT).Style.BackColor = Color.LightCoral
 
-        grdContest.Rows(rowc).Cells(6).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(8).Style.BackColor = Color.LightCoral
-        grdContest.Rows(rowc).Cells(9).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_CALL).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_PROG).Style.BackColor = Color.LightCoral
+        grdContest.Rows(rowc).Cells(COL_LOC).Style.BackColor = Color.LightCoral
 
     End Sub
 
@@ -223,39 +223,39 @@ Partial Public Class frmContasst
     ''' </summary>
     Private Sub ReimpostaColoreColonneEdit(ByVal rowc As Integer)
         If Not stPreference.iEDQSO Then
-            grdContest.Rows(rowc).Cells(0).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_QSONUM).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(0).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_QSONUM).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDRSTd Then
-            grdContest.Rows(rowc).Cells(1).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_RSTD).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(1).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_RSTD).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDDate Then
-            grdContest.Rows(rowc).Cells(2).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_DATE).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(2).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_DATE).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDHour Then
-            grdContest.Rows(rowc).Cells(3).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_TIME).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(3).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_TIME).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDBand Then
-            grdContest.Rows(rowc).Cells(4).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_MHZ).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(4).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_MHZ).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDMode Then
-            grdContest.Rows(rowc).Cells(5).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_MODE).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(5).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_MODE).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDRST Then
-            grdContest.Rows(rowc).Cells(7).Style.BackColor = Color.LightGray
+            grdContest.Rows(rowc).Cells(COL_RST).Style.BackColor = Color.LightGray
         Else
-            grdContest.Rows(rowc).Cells(7).Style.BackColor = Color.White
+            grdContest.Rows(rowc).Cells(COL_RST).Style.BackColor = Color.White
         End If
         If Not stPreference.iEDMolt Then
             grdContest.Rows(rowc).Cells(COL_MOLT).Style.BackColor = Color.LightGray
@@ -271,65 +271,65 @@ Partial Public Class frmContasst
         grdContest.Rows(rowc).Cells(COL_QRB).Style.BackColor = Color.LightGray
         grdContest.Rows(rowc).Cells(COL_QRBTOT).Style.BackColor = Color.LightGray
 
-        grdContest.Rows(rowc).Cells(6).Style.BackColor = Color.White
-        grdContest.Rows(rowc).Cells(8).Style.BackColor = Color.White
-        grdContest.Rows(rowc).Cells(9).Style.BackColor = Color.White
+        grdContest.Rows(rowc).Cells(COL_CALL).Style.BackColor = Color.White
+        grdContest.Rows(rowc).Cells(COL_PROG).Style.BackColor = Color.White
+        grdContest.Rows(rowc).Cells(COL_LOC).Style.BackColor = Color.White
 
     End Sub
 
     ''' <summary>
-    ''' Columns 6, 8 and 9 get no ReadOnly setting here, so they are never made read-only by
+    ''' Call, Prog ricevuto and Locatore get no ReadOnly setting here, so they are never made read-only by
     ''' preference. QRB and QRB Tot always are.
     ''' </summary>
     Private Sub ImpostaEditingColonne()
         If Not stPreference.iEDQSO Then
-            grdContest.Columns(0).ReadOnly = True
-            grdContest.Columns(0).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_QSONUM).ReadOnly = True
+            grdContest.Columns(COL_QSONUM).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(0).ReadOnly = False
-            grdContest.Columns(0).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_QSONUM).ReadOnly = False
+            grdContest.Columns(COL_QSONUM).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDRSTd Then
-            grdContest.Columns(1).ReadOnly = True
-            grdContest.Columns(1).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_RSTD).ReadOnly = True
+            grdContest.Columns(COL_RSTD).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(1).ReadOnly = False
-            grdContest.Columns(1).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_RSTD).ReadOnly = False
+            grdContest.Columns(COL_RSTD).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDDate Then
-            grdContest.Columns(2).ReadOnly = True
-            grdContest.Columns(2).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_DATE).ReadOnly = True
+            grdContest.Columns(COL_DATE).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(2).ReadOnly = False
-            grdContest.Columns(2).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_DATE).ReadOnly = False
+            grdContest.Columns(COL_DATE).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDHour Then
-            grdContest.Columns(3).ReadOnly = True
-            grdContest.Columns(3).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_TIME).ReadOnly = True
+            grdContest.Columns(COL_TIME).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(3).ReadOnly = False
-            grdContest.Columns(3).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_TIME).ReadOnly = False
+            grdContest.Columns(COL_TIME).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDBand Then
-            grdContest.Columns(4).ReadOnly = True
-            grdContest.Columns(4).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_MHZ).ReadOnly = True
+            grdContest.Columns(COL_MHZ).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(4).ReadOnly = False
-            grdContest.Columns(4).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_MHZ).ReadOnly = False
+            grdContest.Columns(COL_MHZ).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDMode Then
-            grdContest.Columns(5).ReadOnly = True
-            grdContest.Columns(5).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_MODE).ReadOnly = True
+            grdContest.Columns(COL_MODE).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(5).ReadOnly = False
-            grdContest.Columns(5).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_MODE).ReadOnly = False
+            grdContest.Columns(COL_MODE).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDRST Then
-            grdContest.Columns(7).ReadOnly = True
-            grdContest.Columns(7).DefaultCellStyle.BackColor = Color.LightGray
+            grdContest.Columns(COL_RST).ReadOnly = True
+            grdContest.Columns(COL_RST).DefaultCellStyle.BackColor = Color.LightGray
         Else
-            grdContest.Columns(7).ReadOnly = False
-            grdContest.Columns(7).DefaultCellStyle.BackColor = Color.White
+            grdContest.Columns(COL_RST).ReadOnly = False
+            grdContest.Columns(COL_RST).DefaultCellStyle.BackColor = Color.White
         End If
         If Not stPreference.iEDMolt Then
             grdContest.Columns(COL_MOLT).ReadOnly = True
@@ -356,9 +356,9 @@ Partial Public Class frmContasst
 
         ' Cell-level styles set earlier would override these defaults, so ImpostaColoreCelle
         ' repaints every row below.
-        grdContest.Columns(6).DefaultCellStyle.BackColor = Color.White
-        grdContest.Columns(8).DefaultCellStyle.BackColor = Color.White
-        grdContest.Columns(9).DefaultCellStyle.BackColor = Color.White
+        grdContest.Columns(COL_CALL).DefaultCellStyle.BackColor = Color.White
+        grdContest.Columns(COL_PROG).DefaultCellStyle.BackColor = Color.White
+        grdContest.Columns(COL_LOC).DefaultCellStyle.BackColor = Color.White
 
         ' imposta colore celle riga per riga
 
@@ -381,16 +381,16 @@ Partial Public Class frmContasst
     Private Sub SetDimGrdContest()
         ' default dimensioni colonne
         Dim sGrd(GRD_NCOLS - 1) As String
-        sGrd(0) = "51"
-        sGrd(1) = "51"
-        sGrd(2) = "88"
-        sGrd(3) = "55"
-        sGrd(4) = "63"
-        sGrd(5) = "55"
-        sGrd(6) = "136"
-        sGrd(7) = "62"
-        sGrd(8) = "78"
-        sGrd(9) = "96"
+        sGrd(COL_QSONUM) = "51"
+        sGrd(COL_RSTD) = "51"
+        sGrd(COL_DATE) = "88"
+        sGrd(COL_TIME) = "55"
+        sGrd(COL_MHZ) = "63"
+        sGrd(COL_MODE) = "55"
+        sGrd(COL_CALL) = "136"
+        sGrd(COL_RST) = "62"
+        sGrd(COL_PROG) = "78"
+        sGrd(COL_LOC) = "96"
         sGrd(COL_MOLT) = "90"
         sGrd(COL_QRB) = "84"
         sGrd(COL_QRBTOT) = "84"
@@ -468,16 +468,16 @@ Partial Public Class frmContasst
         ' With TOT_REC_COUNT = 0 no rows are added. TOT_REC_COUNT must not exceed the slots made
         ' by ReDim stContest(MAX_REC).
         For iCount = 0 To TOT_REC_COUNT - 1
-            row(0) = stContest(iCount).iQSONum
-            row(1) = stContest(iCount).sRSTd
-            row(2) = stContest(iCount).sDate
-            row(3) = stContest(iCount).sTime
-            row(4) = stContest(iCount).sMhz
-            row(5) = stContest(iCount).sMode
-            row(6) = stContest(iCount).sCall
-            row(7) = stContest(iCount).sRST
-            row(8) = stContest(iCount).iProg
-            row(9) = stContest(iCount).sLocat
+            row(COL_QSONUM) = stContest(iCount).iQSONum
+            row(COL_RSTD) = stContest(iCount).sRSTd
+            row(COL_DATE) = stContest(iCount).sDate
+            row(COL_TIME) = stContest(iCount).sTime
+            row(COL_MHZ) = stContest(iCount).sMhz
+            row(COL_MODE) = stContest(iCount).sMode
+            row(COL_CALL) = stContest(iCount).sCall
+            row(COL_RST) = stContest(iCount).sRST
+            row(COL_PROG) = stContest(iCount).iProg
+            row(COL_LOC) = stContest(iCount).sLocat
             row(COL_MOLT) = stContest(iCount).sMolt
             row(COL_QRB) = stContest(iCount).lQRB
             row(COL_QRBTOT) = stContest(iCount).lQRBTot
@@ -517,13 +517,13 @@ Partial Public Class frmContasst
         DisplayRap(grdContest.Rows(rowCurrent))
 
         ' visualizza Azimut
-        ComputeAzimut(grdContest.Rows(rowCurrent).Cells(9).Value, grdContest.Rows(rowCurrent))
+        ComputeAzimut(grdContest.Rows(rowCurrent).Cells(COL_LOC).Value, grdContest.Rows(rowCurrent))
 
         'ricerca call in lista
         CheckCallSign(rowCurrent, colLeave, grdContest.Rows(rowCurrent))
 
         ' ricerca in helplog flaggato
-        SearchHlpCall(rowCurrent, colLeave, grdContest.Rows(rowCurrent).Cells(6).Value)
+        SearchHlpCall(rowCurrent, colLeave, grdContest.Rows(rowCurrent).Cells(COL_CALL).Value)
 
     End Sub
 
@@ -533,7 +533,7 @@ Partial Public Class frmContasst
         loadGridContestData()
         GetQRBTot()
         ' The cursor starts on the Call column of the first row.
-        grdContest.CurrentCell = grdContest.Rows(0).Cells(6)
+        grdContest.CurrentCell = grdContest.Rows(0).Cells(COL_CALL)
         ' A freshly loaded file counts as saved, so closing without edits asks no save question.
         iSaved = -1
     End Sub

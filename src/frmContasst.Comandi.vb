@@ -79,7 +79,7 @@ Partial Public Class frmContasst
                     lblFileCorrente.Text = sCurrentContestFileName
                     SetNewContestFile()
 
-                    grdContest.CurrentCell = grdContest.Rows(0).Cells(6)
+                    grdContest.CurrentCell = grdContest.Rows(0).Cells(COL_CALL)
                 Else
                     MsgBox("IL FILE SPECIFICATO ESISTE, non è possibile procedere.")
                 End If
@@ -143,7 +143,7 @@ Partial Public Class frmContasst
     Public Sub ProcessLocator(ByVal rowIndex As Integer, ByVal row As DataGridViewRow)
         Dim rMolt As Single : Dim rQrb As Single
         Dim sLocDa As String = stGenData.sLocator : Dim sLocA As String
-        sLocA = Trim(row.Cells(9).Value)
+        sLocA = Trim(row.Cells(COL_LOC).Value)
         rMolt = rGetMoltFactor((Trim(row.Cells(COL_MOLT).Value)))
         ' A return of 0 means the distance was computed. Anything else zeroes both the distance
         ' and the cumulative total of the row.
@@ -256,7 +256,7 @@ Partial Public Class frmContasst
 
         ' Blank cells always pass. Cancelling keeps the user in the cell until the value is fixed.
         If Trim(e.FormattedValue) <> "" Then
-            If e.ColumnIndex = 0 Or e.ColumnIndex = 8 Then
+            If e.ColumnIndex = COL_QSONUM Or e.ColumnIndex = COL_PROG Then
                 If Not IsNumeric(e.FormattedValue) Then
                     grdContest.Rows(e.RowIndex).ErrorText = "Inserire un valore numerico"
                     e.Cancel = True
@@ -276,22 +276,21 @@ Partial Public Class frmContasst
     End Sub
 
     ''' <summary>
-    ''' Maximum text length per column. Columns 2 and 4 use the values of COL_MOLT and COL_QRBTOT as
-    ''' their limits. Unlisted columns accept any length.
+    ''' Maximum text length per column. Unlisted columns accept any length.
     ''' </summary>
     Private Function cellaDiTestoIsOk(currentColIndex As Integer, valore As String) As Boolean
         Dim ritorno As Boolean = True
         Select Case currentColIndex
-            Case 1 : If Len(valore) > 3 Then ritorno = False
-            Case 2 : If Len(valore) > COL_MOLT Then ritorno = False
-            Case 3 : If Len(valore) > 5 Then ritorno = False
-            Case 4 : If Len(valore) > COL_QRBTOT Then ritorno = False
-            Case 5 : If Len(valore) > 5 Then ritorno = False
-            Case 6 : If Len(valore) > 20 Then ritorno = False
-            Case 7 : If Len(valore) > 3 Then ritorno = False
-            Case 9 : If Len(valore) > 6 Then ritorno = False
-            Case 10 : If Len(valore) > 6 Then ritorno = False
-            Case 13 : If Len(valore) > 50 Then ritorno = False
+            Case COL_RSTD : If Len(valore) > 3 Then ritorno = False
+            Case COL_DATE : If Len(valore) > 10 Then ritorno = False
+            Case COL_TIME : If Len(valore) > 5 Then ritorno = False
+            Case COL_MHZ : If Len(valore) > 12 Then ritorno = False
+            Case COL_MODE : If Len(valore) > 5 Then ritorno = False
+            Case COL_CALL : If Len(valore) > 20 Then ritorno = False
+            Case COL_RST : If Len(valore) > 3 Then ritorno = False
+            Case COL_LOC : If Len(valore) > 6 Then ritorno = False
+            Case COL_MOLT : If Len(valore) > 6 Then ritorno = False
+            Case COL_NOTE : If Len(valore) > 50 Then ritorno = False
 
         End Select
         cellaDiTestoIsOk = ritorno
@@ -340,9 +339,9 @@ Partial Public Class frmContasst
     Public Sub CheckCallSign(ByVal rowNow As Long, ByVal colLeave As Integer, ByVal row As DataGridViewRow)
         Dim sCall As String
         Dim ifTrovato As Integer : Dim iNumFound As Integer : Dim lFirstRowFound As Long
-        ' Runs only when leaving column 6 on the row recorded in rowLeave.
-        If colLeave = 6 And rowLeave = rowNow Then
-            sCall = row.Cells(6).Value
+        ' Runs only when leaving the Call column on the row recorded in rowLeave.
+        If colLeave = COL_CALL And rowLeave = rowNow Then
+            sCall = row.Cells(COL_CALL).Value
             ifTrovato = ifFindCallSign(sCall, iNumFound, lFirstRowFound)
             ' With sView cleared, MostraNotifica shows only the sTmp text rather than the match
             ' list.
@@ -381,12 +380,12 @@ Partial Public Class frmContasst
             panNotifiche.BackColor = Color.LightGray
         End If
         panNotifiche.Visible = True
-        ' With an array, notifica is ignored, and entries 0 to COL_MOLT are appended to whatever
+        ' With an array, notifica is ignored, and entries 0 to 10 are appended to whatever
         ' text is already there. Without one, the text is replaced.
         If IsNothing(arrayNotifiche) Then
             txtNotifica.Text = notifica
         Else
-            For i = 0 To COL_MOLT
+            For i = 0 To 10
                 txtNotifica.Text = txtNotifica.Text + arrayNotifiche(i) + vbNewLine
             Next
 
@@ -541,11 +540,11 @@ Partial Public Class frmContasst
     End Sub
 
     Private Sub ClearTimeERiposiziona()
-        ' Only a non-empty column 3 is cleared. Focus then moves to column 6 and the notifications
-        ' are hidden.
-        If grdContest.Rows(rowCurrent).Cells(3).Value <> "" Then
-            grdContest.Rows(rowCurrent).Cells(3).Value = ""
-            grdContest.CurrentCell = grdContest.Rows(rowCurrent).Cells(6)
+        ' Only a non-empty Ora cell is cleared. Focus then moves to the Call column and the
+        ' notifications are hidden.
+        If grdContest.Rows(rowCurrent).Cells(COL_TIME).Value <> "" Then
+            grdContest.Rows(rowCurrent).Cells(COL_TIME).Value = ""
+            grdContest.CurrentCell = grdContest.Rows(rowCurrent).Cells(COL_CALL)
             ClearPanNotifiche()
         End If
     End Sub
@@ -559,8 +558,8 @@ Partial Public Class frmContasst
         Dim ScercaStazStor As String
         iColRif = ifTypeFind()
         Select Case iColRif
-            Case 6 'stazione stor sf
-                ScercaStazStor = grdContest.Rows(rowCurrent).Cells(6).Value
+            Case COL_CALL 'stazione stor sf
+                ScercaStazStor = grdContest.Rows(rowCurrent).Cells(COL_CALL).Value
                 scercaHsLog = UCase(InputBox("Digitare il nominativo da cercare nel Log.", "Cerca Nominativo", ScercaStazStor))
                 ' An empty input box ends the search without touching the notification panel.
                 If scercaHsLog = "" Then Exit Sub
@@ -574,10 +573,10 @@ Partial Public Class frmContasst
     Public Function ifTypeFind() As Integer
         ifTypeFind = colCurrent
         Select Case colCurrent
-            Case 6, 8, 9, 13
+            Case COL_CALL, COL_PROG, COL_LOC, COL_NOTE
                 ifTypeFind = colCurrent
             Case Else
-                ifTypeFind = 6
+                ifTypeFind = COL_CALL
         End Select
     End Function
 
@@ -652,13 +651,13 @@ Partial Public Class frmContasst
         If Not bManageHlp Then Exit Sub
         ' Call signs of 2 characters or fewer clear the results instead of searching.
         If Len(Trim(sCallS)) <= 2 Then
-            ReDim risultatoRicercaHlp(COL_QRB - 1)
+            ReDim risultatoRicercaHlp(10)
             ClearOggettiRisultatoRicercaHelpLog()
             Exit Sub
         End If
         If colLeave <> 6 Then Exit Sub
-        ' Results are sized to COL_QRB entries, indices 0 to COL_QRB - 1.
-        ReDim risultatoRicercaHlp(COL_QRB - 1)
+        ' Results are sized to 11 entries, indices 0 to 10.
+        ReDim risultatoRicercaHlp(10)
         If Trim(sCallS) <> "" And bManageHlp = True Then
             ifTrovato = SearchInHelplogByCall(sCallS, risultatoRicercaHlp, 0)
             If ifTrovato Then
@@ -731,12 +730,12 @@ Partial Public Class frmContasst
     Private Sub GetFormHlpLog(iNDex As Integer, Optional bForce As Boolean = False)
         Dim sLoc As String = ""
 
-        ' Acts only in column 9 unless bForce is set. A blank locator from the help log leaves the
+        ' Acts only in the Locatore column unless bForce is set. A blank locator from the help log leaves the
         ' cell as it is.
-        If rowCurrent >= 0 AndAlso (colCurrent = 9 Or bForce) Then
+        If rowCurrent >= 0 AndAlso (colCurrent = COL_LOC Or bForce) Then
             sLoc = Trim(risultatoRicercaHlp(iNDex).sLocat)
             If Trim(sLoc) <> "" Then
-                grdContest.Rows(rowCurrent).Cells(9).Value = sLoc
+                grdContest.Rows(rowCurrent).Cells(COL_LOC).Value = sLoc
                 iSaved = 0
                 ' The filled row is flagged unconfirmed until RowValidated runs, so opening,
                 ' creating or exporting warns about it.

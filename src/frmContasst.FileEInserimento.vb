@@ -171,91 +171,91 @@ ferror:
 
     End Sub
     ''' <summary>
-    ''' Defaults are filled only when the call cell (column 6) has just been left on the current row
+    ''' Defaults are filled only when the call cell (COL_CALL) has just been left on the current row
     ''' and is not blank; cells already filled are never overwritten.
     ''' </summary>
     Private Sub SetDefault(ByVal row As DataGridViewRow)
         ' Setta valori di default
-        If colLeave = 6 And rowLeave = rowCurrent And rowCurrent > 0 And Trim(row.Cells(6).Value) <> "" Then
+        If colLeave = COL_CALL And rowLeave = rowCurrent And rowCurrent > 0 And Trim(row.Cells(COL_CALL).Value) <> "" Then
             ' Progressivo QSO
-            If Trim(row.Cells(0).Value) = "" Then
+            If Trim(row.Cells(COL_QSONUM).Value) = "" Then
                 ' Later rows copy from the previous record, and the QSO number is the previous
                 ' number plus 1.
-                row.Cells(0).Value = stContest(rowCurrent - 1).iQSONum + 1
+                row.Cells(COL_QSONUM).Value = stContest(rowCurrent - 1).iQSONum + 1
             End If
             ' RST Inviato
-            If Trim(row.Cells(1).Value) = "" Then
-                row.Cells(1).Value = stContest(rowCurrent - 1).sRSTd
+            If Trim(row.Cells(COL_RSTD).Value) = "" Then
+                row.Cells(COL_RSTD).Value = stContest(rowCurrent - 1).sRSTd
             End If
             ' Data
-            If Trim(row.Cells(2).Value) = "" Then
-                row.Cells(2).Value = stContest(rowCurrent - 1).sDate
+            If Trim(row.Cells(COL_DATE).Value) = "" Then
+                row.Cells(COL_DATE).Value = stContest(rowCurrent - 1).sDate
             End If
             ' Ora
-            If Trim(row.Cells(3).Value) = "" Then
+            If Trim(row.Cells(COL_TIME).Value) = "" Then
                 If stPreference.iAutoHour <> 0 Then
-                    row.Cells(3).Value = ComputeUtcTime()
+                    row.Cells(COL_TIME).Value = ComputeUtcTime()
                 Else
-                    row.Cells(3).Value = stContest(rowCurrent - 1).sTime
+                    row.Cells(COL_TIME).Value = stContest(rowCurrent - 1).sTime
                 End If
             End If
 
             ' Mhz
-            If Trim(row.Cells(4).Value) = "" Then
-                row.Cells(4).Value = stContest(rowCurrent - 1).sMhz
+            If Trim(row.Cells(COL_MHZ).Value) = "" Then
+                row.Cells(COL_MHZ).Value = stContest(rowCurrent - 1).sMhz
             End If
             ' Mode
-            If Trim(row.Cells(5).Value) = "" Then
-                row.Cells(5).Value = stContest(rowCurrent - 1).sMode
+            If Trim(row.Cells(COL_MODE).Value) = "" Then
+                row.Cells(COL_MODE).Value = stContest(rowCurrent - 1).sMode
             End If
             ' RST Ricevuto
-            If Trim(row.Cells(7).Value) = "" Then
-                row.Cells(7).Value = stContest(rowCurrent - 1).sRST
+            If Trim(row.Cells(COL_RST).Value) = "" Then
+                row.Cells(COL_RST).Value = stContest(rowCurrent - 1).sRST
             End If
             ' Prefisso locator  
-            If Trim(row.Cells(9).Value) = "" Then
-                row.Cells(9).Value = stPreference.sPrefixLoc
+            If Trim(row.Cells(COL_LOC).Value) = "" Then
+                row.Cells(COL_LOC).Value = stPreference.sPrefixLoc
             End If
 
         End If
         ' The first row has no previous record, so fixed starting values are used instead.
-        If colLeave = 6 And rowLeave = rowCurrent And rowCurrent = 0 And Trim(row.Cells(6).Value) <> "" Then
+        If colLeave = COL_CALL And rowLeave = rowCurrent And rowCurrent = 0 And Trim(row.Cells(COL_CALL).Value) <> "" Then
             ' Progressivo QSO
-            If Trim(row.Cells(0).Value) = "" Then
-                row.Cells(0).Value = "1"
+            If Trim(row.Cells(COL_QSONUM).Value) = "" Then
+                row.Cells(COL_QSONUM).Value = "1"
             End If
             ' Mode
-            If Trim(row.Cells(5).Value) = "" Then
+            If Trim(row.Cells(COL_MODE).Value) = "" Then
                 ' The mode default is set before the RST is chosen, so an empty mode gives SSB and
                 ' an RST of "59".
-                row.Cells(5).Value = "SSB"
+                row.Cells(COL_MODE).Value = "SSB"
             End If
             Dim sRst As String
             ' RST 
-            If Trim(row.Cells(5).Value) = "CW" Then
+            If Trim(row.Cells(COL_MODE).Value) = "CW" Then
                 sRst = "599"
             Else
                 sRst = "59"
             End If
             ' RST Inviato
-            If Trim(row.Cells(1).Value) = "" Then
-                row.Cells(1).Value = sRst
+            If Trim(row.Cells(COL_RSTD).Value) = "" Then
+                row.Cells(COL_RSTD).Value = sRst
             End If
             ' Data
-            If Trim(row.Cells(2).Value) = "" Then
-                row.Cells(2).Value = Format(Now(), "dd-MM-yyyy")
+            If Trim(row.Cells(COL_DATE).Value) = "" Then
+                row.Cells(COL_DATE).Value = Format(Now(), "dd-MM-yyyy")
             End If
             ' Ora
-            If Trim(row.Cells(3).Value) = "" Then
+            If Trim(row.Cells(COL_TIME).Value) = "" Then
                 If stPreference.iAutoHour <> 0 Then
-                    row.Cells(3).Value = ComputeUtcTime()
+                    row.Cells(COL_TIME).Value = ComputeUtcTime()
                 Else
-                    row.Cells(3).Value = "00.00"
+                    row.Cells(COL_TIME).Value = "00.00"
                 End If
             End If
 
             ' Mhz
-            If Trim(row.Cells(4).Value) = "" Then
+            If Trim(row.Cells(COL_MHZ).Value) = "" Then
                 sTmp = ""
                 ' Band 0 gives 144 and band 2 gives 430; any other band leaves the frequency
                 ' empty.
@@ -265,16 +265,16 @@ ferror:
                     Case 2
                         sTmp = "430"
                 End Select
-                row.Cells(4).Value = sTmp
+                row.Cells(COL_MHZ).Value = sTmp
             End If
 
             ' RST Ricevuto
-            If Trim(row.Cells(7).Value) = "" Then
-                row.Cells(7).Value = sRst
+            If Trim(row.Cells(COL_RST).Value) = "" Then
+                row.Cells(COL_RST).Value = sRst
             End If
             ' Prefisso locator  
-            If Trim(row.Cells(9).Value) = "" Then
-                row.Cells(9).Value = stPreference.sPrefixLoc
+            If Trim(row.Cells(COL_LOC).Value) = "" Then
+                row.Cells(COL_LOC).Value = stPreference.sPrefixLoc
             End If
         End If
     End Sub
@@ -288,8 +288,8 @@ ferror:
                 lblRptRst.Text = stPreference.sRapRST
                 ' The number is left-padded with zeros and cut to 3 digits below 1000, else 4: 7
                 ' gives "007", 1234 gives "1234".
-                sRap = "0000" & row.Cells(0).Value
-                If Val(row.Cells(0).Value) < 1000 Then
+                sRap = "0000" & row.Cells(COL_QSONUM).Value
+                If Val(row.Cells(COL_QSONUM).Value) < 1000 Then
                     iLen = 3
 
                 Else
@@ -311,11 +311,11 @@ ferror:
         If TypeOf e.Control Is TextBox Then
             DirectCast(e.Control, TextBox).CharacterCasing = CharacterCasing.Upper
         End If
-        If (grdContest.CurrentCell.ColumnIndex = 6 _
-              Or grdContest.CurrentCell.ColumnIndex = 8 _
+        If (grdContest.CurrentCell.ColumnIndex = COL_CALL _
+              Or grdContest.CurrentCell.ColumnIndex = COL_PROG _
               Or grdContest.CurrentCell.ColumnIndex = COL_NOTE _
-              Or grdContest.CurrentCell.ColumnIndex = 9) And Not (e.Control Is Nothing) Then
-            ' Columns 6, 8, 9 and the note column are assumed to edit through a TextBox.
+              Or grdContest.CurrentCell.ColumnIndex = COL_LOC) And Not (e.Control Is Nothing) Then
+            ' Call, Prog ricevuto, Locatore and Note are assumed to edit through a TextBox.
             Dim ctrTb As TextBox = DirectCast(e.Control, TextBox)
             ' The editing TextBox can be reused between cells, so the handler is removed before it
             ' is added to keep a single KeyDown subscription.
@@ -355,22 +355,22 @@ ferror:
         ' Nothing is copied while the grid is loading, so filling the grid does not write back
         ' into stContest.
         If gridIsLoading = False Then
-            stContest(rowIndex).iQSONum = Val(row.Cells(0).Value)
-            stContest(rowIndex).sRSTd = row.Cells(1).Value
-            stContest(rowIndex).sDate = row.Cells(2).Value
-            stContest(rowIndex).sTime = row.Cells(3).Value
-            stContest(rowIndex).sMhz = row.Cells(4).Value
-            stContest(rowIndex).sMode = row.Cells(5).Value
-            stContest(rowIndex).sCall = row.Cells(6).Value
-            stContest(rowIndex).sRST = row.Cells(7).Value
+            stContest(rowIndex).iQSONum = Val(row.Cells(COL_QSONUM).Value)
+            stContest(rowIndex).sRSTd = row.Cells(COL_RSTD).Value
+            stContest(rowIndex).sDate = row.Cells(COL_DATE).Value
+            stContest(rowIndex).sTime = row.Cells(COL_TIME).Value
+            stContest(rowIndex).sMhz = row.Cells(COL_MHZ).Value
+            stContest(rowIndex).sMode = row.Cells(COL_MODE).Value
+            stContest(rowIndex).sCall = row.Cells(COL_CALL).Value
+            stContest(rowIndex).sRST = row.Cells(COL_RST).Value
             ' Se il numero progressivo e' vuoto lo mette a '0'
-            If IsNumeric(row.Cells(8).Value) Then
-                stContest(rowIndex).iProg = Val(row.Cells(8).Value)
+            If IsNumeric(row.Cells(COL_PROG).Value) Then
+                stContest(rowIndex).iProg = Val(row.Cells(COL_PROG).Value)
             Else
                 stContest(rowIndex).iProg = 0
-                row.Cells(8).Value = 0
+                row.Cells(COL_PROG).Value = 0
             End If
-            stContest(rowIndex).sLocat = row.Cells(9).Value
+            stContest(rowIndex).sLocat = row.Cells(COL_LOC).Value
             stContest(rowIndex).sMolt = row.Cells(COL_MOLT).Value
             stContest(rowIndex).lQRB = Val(row.Cells(COL_QRB).Value)
             stContest(rowIndex).lQRBTot = Val(row.Cells(COL_QRBTOT).Value)
@@ -386,7 +386,7 @@ ferror:
         Dim y2 As Single
         If gridIsLoading = False Then
             If row IsNot Nothing Then
-                sCall = Trim(row.Cells(6).Value)
+                sCall = Trim(row.Cells(COL_CALL).Value)
             End If
 
             If Trim(sDXLoc) <> "" And fraAzimut.Visible = True Then

@@ -60,10 +60,6 @@ Partial Public Class frmContasst
     Private Const COL_PROG As Integer = 8
     Private Const COL_LOC As Integer = 9
     Private Const COL_MOLT As Integer = 10
-    ''' <summary>
-    ''' COL_QRB also sizes risultatoRicercaHlp: its upper bound is COL_QRB - 1 = 10, so it holds 11
-    ''' elements (0 to 10). Moving this column to another index resizes that array as well.
-    ''' </summary>
     Private Const COL_QRB As Integer = 11
     Private Const COL_QRBTOT As Integer = 12
     Private Const COL_NOTE As Integer = 13
@@ -83,7 +79,7 @@ Partial Public Class frmContasst
     Private bManageHlp As Integer   ' stato di servizio per l'hlp
 
     ' Patch per HelpLog - evita bug di rientro su Load...
-    Private risultatoRicercaHlp(COL_QRB - 1) As CONTASST_BAS.HelpLoglightType
+    Private risultatoRicercaHlp(10) As CONTASST_BAS.HelpLoglightType
     Private Const HELPLOG_0 As Integer = 0  ' Pattern
     Private Const HELPLOG_1 As Integer = 1  ' Match esatto
     Private Const HELPLOG_2 As Integer = 2  ' Match parziale
