@@ -1,5 +1,4 @@
-' Jobs 1, 7, 8, 21, 22, 23: start, contest data, preferences, About, map, exit; and the settings
-' file rules they rest on.
+' Start, contest data, preferences, About, map and exit; and the settings file rules they rest on.
 Public Class AvvioTest
 
     <Fact>

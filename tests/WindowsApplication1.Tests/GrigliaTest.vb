@@ -1,5 +1,4 @@
-' Jobs 2, 3, 4, 5, 6, 9, 10, 17: the grid, the contest file and the locator; and the rules they
-' rest on.
+' The grid, the contest file and the locator; and the rules they rest on.
 Imports System.Reflection
 
 Public Class GrigliaTest

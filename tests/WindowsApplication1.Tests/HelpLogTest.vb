@@ -1,4 +1,4 @@
-' Jobs 16, 18, 19, 20: help log, quick manual, report mail, web help; and the help log search rules.
+' Help log, quick manual, report mail, web help; and the help log search rules.
 Imports System.Reflection
 
 Public Class HelpLogTest

@@ -1,5 +1,5 @@
-' Jobs 11 to 15: statistics, log and summary sheets, EDI and the other exports; and the score,
-' format and check rules they rest on.
+' Statistics, log and summary sheets, EDI and the other exports; and the score, format and check
+' rules they rest on.
 Public Class PunteggioTest
 
     ' The sample log, with its distances not yet computed.
