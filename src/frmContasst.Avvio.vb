@@ -109,9 +109,8 @@ Partial Public Class frmContasst
         sValinRegistro = leggiParametroFileProperty(varParagraph, varKey, varDefault)
         Dim winstate As Long = Val(sValinRegistro)
 
-        ' A value of 2 is FormWindowState.Maximized. A maximized window keeps its state and skips
-        ' the saved width and height.
-        If winstate = 2 Then
+        ' A maximized window keeps its state and skips the saved width and height.
+        If winstate = FormWindowState.Maximized Then
             varForm.WindowState = winstate
             Exit Sub
         End If

@@ -508,31 +508,27 @@ Partial Public Class frmContasst
     End Sub
 
     Private Sub grdContest_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles grdContest.KeyDown
-        Dim iKey As Integer : Dim ii As Integer
-
-
-        iKey = e.KeyCode
         If My.Computer.Keyboard.CtrlKeyDown Then
-            If iKey = 112 Then 'ctrl+F1
+            If e.KeyCode = Keys.F1 Then 'ctrl+F1
                 GetFormHlpLog(0)
                 e.Handled = True
             End If
-            If iKey = 113 Then 'ctrl+F2
+            If e.KeyCode = Keys.F2 Then 'ctrl+F2
                 GetFormHlpLog(1)
                 e.Handled = True
             End If
-            If iKey = 114 Then 'ctrl+F3
+            If e.KeyCode = Keys.F3 Then 'ctrl+F3
                 GetFormHlpLog(2)
                 e.Handled = True
             End If
         End If
         ' F12 is the same as Ctrl+F1. GetFormHlpLog ignores these keys unless the current column
-        ' is 9.
-        If iKey = 123 Then 'F12
+        ' is the Locatore column.
+        If e.KeyCode = Keys.F12 Then
             GetFormHlpLog(0)
             e.Handled = True
         End If
-        If iKey = 116 Then 'F5
+        If e.KeyCode = Keys.F5 Then
             ClearTimeERiposiziona()
             e.Handled = True
         End If
@@ -597,10 +593,8 @@ Partial Public Class frmContasst
 
     Private Sub txtAntQsoLocator_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtAntQsoLocator.KeyPress
 
-        If e.KeyChar.GetHashCode = 851981 Then
-            Dim row As DataGridViewRow
-            row = Nothing
-            ComputeAzimut(txtAntQsoLocator.Text, row)
+        If e.KeyChar = ControlChars.Cr Then
+            ComputeAzimut(txtAntQsoLocator.Text, Nothing)
         End If
 
     End Sub
