@@ -291,7 +291,7 @@ Module CONTASST_BAS
         deCriptString = s
     End Function
 
-    Public Sub PrinStatusLabel(ByVal lbl As ToolStripStatusLabel, ByVal sTesto As String)
+    Public Sub PrintStatusLabel(ByVal lbl As ToolStripStatusLabel, ByVal sTesto As String)
         lbl.Text = sTesto
     End Sub
 #End Region

@@ -68,7 +68,7 @@ Partial Public Class frmContasst
         ' setupGrid.
         loadCurrentContestFile()
 
-        PrinStatusLabel(lblStatusBar, "")
+        PrintStatusLabel(lblStatusBar, "")
 
         AccendiSemaforo()
 

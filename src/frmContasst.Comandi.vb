@@ -238,7 +238,7 @@ Partial Public Class frmContasst
 
         frmContData.ShowDialog()
         AccendiSemaforo()
-        PrinStatusLabel(lblStatusBar, "")
+        PrintStatusLabel(lblStatusBar, "")
 
     End Sub
 
@@ -548,18 +548,16 @@ Partial Public Class frmContasst
     Private Sub Cerca()
         ' No search while a notification is showing.
         If panNotifiche.Visible Then Exit Sub
-        Dim ifTrovato As Integer
-        Dim EditCell As DataGridViewTextBoxCell
-        Dim scercaHsLog As String : Dim iColRif As Integer
-        Dim ScercaStazStor As String
+        Dim sCallCercato As String : Dim iColRif As Integer
+        Dim sCallRiga As String
         iColRif = ifTypeFind()
         Select Case iColRif
             Case COL_CALL 'stazione stor sf
-                ScercaStazStor = grdContest.Rows(rowCurrent).Cells(COL_CALL).Value
-                scercaHsLog = UCase(InputBox("Digitare il nominativo da cercare nel Log.", "Cerca Nominativo", ScercaStazStor))
+                sCallRiga = grdContest.Rows(rowCurrent).Cells(COL_CALL).Value
+                sCallCercato = UCase(InputBox("Digitare il nominativo da cercare nel Log.", "Cerca Nominativo", sCallRiga))
                 ' An empty input box ends the search without touching the notification panel.
-                If scercaHsLog = "" Then Exit Sub
-                ifTrovato = ifFindCallSign(scercaHsLog, 0, 0)
+                If sCallCercato = "" Then Exit Sub
+                ifFindCallSign(sCallCercato, 0, 0)
                 MostraNotifica("", sView)
                 sView = Nothing
         End Select
@@ -653,7 +651,7 @@ Partial Public Class frmContasst
         ' Results are sized to 11 entries, indices 0 to 10.
         ReDim risultatoRicercaHlp(10)
         If Trim(sCallS) <> "" And bManageHlp = True Then
-            ifTrovato = SearchInHelplogByCall(sCallS, risultatoRicercaHlp, 0)
+            ifTrovato = SearchInHelplogByCall(sCallS, risultatoRicercaHlp, HELPLOG_PATTERN)
             If ifTrovato Then
                 visualizzaRisultatoRicercaHelpLog(risultatoRicercaHlp)
             Else
@@ -721,13 +719,13 @@ Partial Public Class frmContasst
         End If
     End Sub
 
-    Private Sub GetFormHlpLog(iNDex As Integer, Optional bForce As Boolean = False)
+    Private Sub GetFormHlpLog(iIndice As Integer, Optional bForce As Boolean = False)
         Dim sLoc As String = ""
 
         ' Acts only in the Locatore column unless bForce is set. A blank locator from the help log leaves the
         ' cell as it is.
         If rowCurrent >= 0 AndAlso (colCurrent = COL_LOC Or bForce) Then
-            sLoc = Trim(risultatoRicercaHlp(iNDex).sLocat)
+            sLoc = Trim(risultatoRicercaHlp(iIndice).sLocat)
             If Trim(sLoc) <> "" Then
                 grdContest.Rows(rowCurrent).Cells(COL_LOC).Value = sLoc
                 iSaved = 0

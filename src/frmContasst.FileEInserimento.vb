@@ -380,10 +380,10 @@ ferror:
     End Sub
     Private Sub ComputeAzimut(ByVal sDXLoc As String, ByVal row As DataGridViewRow)
         Dim sCall As String = ""
-        Dim x1 As Single
-        Dim x2 As Single
-        Dim y1 As Single
-        Dim y2 As Single
+        Dim rAzimutDE As Single
+        Dim rAzimutDX As Single
+        Dim iRetDE As Integer
+        Dim iRetDX As Integer
         If gridIsLoading = False Then
             If row IsNot Nothing Then
                 sCall = Trim(row.Cells(COL_CALL).Value)
@@ -395,17 +395,17 @@ ferror:
                 Dim sDX As String
                 sDE = UCase(stGenData.sLocator)
                 sDX = UCase(sDXLoc)
-                LocatorToXY((sDE), y1, 0, 0)
-                LocatorToXY((sDX), y2, 0, 0)
+                LocatorToXY(sDE, iRetDE, 0, 0)
+                LocatorToXY(sDX, iRetDX, 0, 0)
                 ' Bearings are computed only when neither LocatorToXY result equals 1; otherwise
-                ' x1 and x2 stay 0 and 0° is shown.
-                If y1 <> 1 And y2 <> 1 Then
-                    ' x1 is the bearing from the own locator to the other station, and x2 is the
-                    ' reverse bearing.
-                    CalcolaAzimut(sDE, sDX, x1)
-                    CalcolaAzimut(sDX, sDE, x2)
+                ' both stay 0 and 0° is shown.
+                If iRetDE <> 1 And iRetDX <> 1 Then
+                    ' rAzimutDE is the bearing from the own locator to the other station, and
+                    ' rAzimutDX is the reverse bearing.
+                    CalcolaAzimut(sDE, sDX, rAzimutDE)
+                    CalcolaAzimut(sDX, sDE, rAzimutDX)
                 End If
-                txtAntMyAzimut.Text = x1 & ChrW(176)
+                txtAntMyAzimut.Text = rAzimutDE & ChrW(176)
                 txtAntMyLocator.Text = stGenData.sLocator
                 txtAntMyCall.Text = stGenData.sCall
                 If sCall <> "" Then
@@ -414,7 +414,7 @@ ferror:
                     ' With no call in the row, the other station is shown as "St. DX".
                     txtAntQsoCall.Text = "St. DX"
                 End If
-                txtAntQsoAzimut.Text = x2 & ChrW(176)
+                txtAntQsoAzimut.Text = rAzimutDX & ChrW(176)
 
             End If
 

@@ -75,13 +75,12 @@ Partial Public Class frmContasst
     Private rowDeleted As Integer = -1
     Private gridIsLoading As Boolean
 
-    Private flagMIO As Boolean
-    Private bManageHlp As Integer   ' stato di servizio per l'hlp
+    Private bManageHlp As Boolean   ' stato di servizio per l'hlp
 
     ' Patch per HelpLog - evita bug di rientro su Load...
     Private risultatoRicercaHlp(10) As CONTASST_BAS.HelpLoglightType
-    Private Const HELPLOG_0 As Integer = 0  ' Pattern
-    Private Const HELPLOG_1 As Integer = 1  ' Match esatto
-    Private Const HELPLOG_2 As Integer = 2  ' Match parziale
+    Private Const HELPLOG_PATTERN As Integer = 0
+    Private Const HELPLOG_ESATTO As Integer = 1
+    Private Const HELPLOG_PARZIALE As Integer = 2
 
 End Class
