@@ -44,7 +44,7 @@ Module ADIF_BAS
         End If
         GetADIFfield = sValue
     End Function
-    Function DecodeBand(ByVal sFreq As String) As Object
+    Function DecodeBand(ByVal sFreq As String) As String
         Dim lFreq As Long
         Dim sBand As String
 
@@ -104,10 +104,9 @@ Module ADIF_BAS
     Sub WriteADIFfield(ByVal iFNum As Integer, ByVal sFieldName As String, ByVal sValue As String)
         Dim iLen As Integer
         Dim sFS As String
-        Dim i As Integer
 
-        i = ifSearchAndReplace(sValue, ">", "")
-        i = ifSearchAndReplace(sValue, "<", "")
+        ifSearchAndReplace(sValue, ">", "")
+        ifSearchAndReplace(sValue, "<", "")
         ' The length is taken after the replacements so that the count matches the value actually
         ' written.
         iLen = Len(sValue)

@@ -26,7 +26,7 @@ Public Class frmContData
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' A call sign made only of spaces counts as empty. Exiting here keeps the dialog open and
         ' saves nothing.
-        If Trim(Trim(txtDatGenCALL.Text)) = "" Then
+        If Trim(txtDatGenCALL.Text) = "" Then
             MessageBox.Show("ATTENZIONE! Il Nominativo è un dato obbligatorio", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
@@ -176,7 +176,7 @@ Public Class frmContData
         ' becomes "0".
         stContestData.sASL = "" & Val(Trim(txtContASL.Text))
         stContestData.sRxTx = Trim(txtContRXTX.Text)
-        stContestData.lWatt = "" & Val(Trim(txtContWATT.Text))
+        stContestData.lWatt = Val(Trim(txtContWATT.Text))
         stContestData.sAntena = Trim(txtContANTENA.Text)
 
         stContestData.sOperators = Trim(txtContOPERATORS.Text)
@@ -184,9 +184,8 @@ Public Class frmContData
 
         ' ricerca della virgola
         Dim sNumero As String
-        Dim iRsultSearAndRep As Integer
         sNumero = Trim(txtContENDMOLT.Text)
-        iRsultSearAndRep = ifSearchAndReplace(sNumero, ",", ".")
+        ifSearchAndReplace(sNumero, ",", ".")
 
         ' Val accepts only "." as the decimal separator: "1,5" gives 1 while "1.5" gives 1.5. That
         ' is why the comma is searched for above.

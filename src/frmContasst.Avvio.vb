@@ -34,12 +34,9 @@ Partial Public Class frmContasst
 
         sLogFileName = logDataPath & "LOG.TXT"
 
-        Dim fSize As Single = Me.Font.Size
-        fSize = fSize + 1
-
         ' The form font is replaced by a copy one point larger, before the form and grid are
         ' sized.
-        Me.Font = New Font(Me.Font.Name, fSize, Me.Font.Style, Me.Font.Unit)
+        Me.Font = New Font(Me.Font.Name, Me.Font.Size + 1, Me.Font.Style, Me.Font.Unit)
 
         lblFileCorrente.Text = sCurrentContestFileName
 
@@ -407,13 +404,8 @@ Partial Public Class frmContasst
             ' Str puts a leading space before non-negative numbers, and Mid(...,2) strips it.
             ' Padding with "000" and keeping the right three characters gives the key, for example
             ' 7 -> "0007" -> "007" and 12 -> "00012" -> "012".
-            Dim sc As String = "000" & Mid(Str(col), 2)
-            Dim sw As String = Strings.Right(sc, 3)
-            Dim key As String = sw
-            Dim def As String = sDef(col)
-            Dim sValin As String = leggiParametroFileProperty(Paragraph, key, def)
-            Dim [dim] As Long = Val(sValin)
-            grdContest.Columns(col).Width = [dim]
+            Dim key As String = Strings.Right("000" & Mid(Str(col), 2), 3)
+            grdContest.Columns(col).Width = Val(leggiParametroFileProperty(Paragraph, key, sDef(col)))
         Next
     End Sub
 

@@ -1,12 +1,5 @@
 Imports WindowsApplication1.CONTASST_BAS
 Imports WindowsApplication1.contasstNewModule
-Imports WindowsApplication1.frmContasst
-Imports WindowsApplication1.frmContData
-Imports WindowsApplication1.frmPreference
-Imports WindowsApplication1.frmRecupero
-Imports WindowsApplication1.frmQSOData
-Imports WindowsApplication1.frmExpEDI
-Imports WindowsApplication1.frmNominativoNonTrovato
 
 
 Partial Public Class frmContasst
@@ -65,12 +58,7 @@ Partial Public Class frmContasst
         SetTimerOff()
         NotificaRigaNonConfermata()
         Dim sNewFileName As String = sfCercaFile(".gfc", "All files (*.*)|*.*|Contest files (*.gfc)|*.gfc", False)
-        Dim sCurrentFileName = sNewFileName : Dim sFileExt = ".GFC" : Dim sPath As String = "" : Dim sFileNameSolo As String = ""
-        Dim sEstensione As String = ""
-        Dim sNomeCompleto As String = ""
-        Dim bFileNameOk As Integer
-        bFileNameOk = FileNameIsOk(sCurrentFileName, sFileExt, sPath, sFileNameSolo, sEstensione, sNomeCompleto)
-        If bFileNameOk <> 0 Then
+        If FileNameIsOk(sNewFileName, ".GFC") <> 0 Then
             If Trim(sNewFileName) <> "" Then
                 ' An existing file is never overwritten; a new contest needs a name not yet on
                 ' disk.
@@ -144,7 +132,7 @@ Partial Public Class frmContasst
         Dim rMolt As Single : Dim rQrb As Single
         Dim sLocDa As String = stGenData.sLocator : Dim sLocA As String
         sLocA = Trim(row.Cells(COL_LOC).Value)
-        rMolt = rGetMoltFactor((Trim(row.Cells(COL_MOLT).Value)))
+        rMolt = rGetMoltFactor(Trim(row.Cells(COL_MOLT).Value))
         ' A return of 0 means the distance was computed. Anything else zeroes both the distance
         ' and the cumulative total of the row.
         If ifComputeQRB(sLocDa, sLocA, -1, rQrb, rMolt) = 0 Then
@@ -301,7 +289,7 @@ Partial Public Class frmContasst
     ''' before comparing. The scan stops at the first blank call sign, so entries after a gap are
     ''' never searched.
     ''' </summary>
-    Public Function ifFindCallSign(ByVal sCall As String, ByRef iNumFound As Integer, ByRef lFirstRowFound As Long) As Object
+    Public Function ifFindCallSign(ByVal sCall As String, ByRef iNumFound As Integer, ByRef lFirstRowFound As Long) As Integer
         Dim i As Integer : Dim sCallFound As String : Dim j As Integer
         ReDim sView(500)
 
@@ -418,7 +406,7 @@ Partial Public Class frmContasst
 
     Public Sub ReCalculate(ByVal iRefresh As Integer)
         Dim i As Integer
-        Dim rMolt As Single : Dim rQrb As Single : Dim sLocDa As String : Dim sLocA As String
+        Dim rMolt As Single : Dim rQrb As Single : Dim sLocDa As String
 
 
         rQRBTot = 0
@@ -428,7 +416,7 @@ Partial Public Class frmContasst
         TOT_REC_COUNT = iCalcolaRecordAttivi(stContest)
         For i = 0 To TOT_REC_COUNT - 1
 
-            rMolt = rGetMoltFactor((stContest(i).sMolt))
+            rMolt = rGetMoltFactor(stContest(i).sMolt)
             ' And binds tighter than Or. A row counts when its locator is longer than 2
             ' characters, or when its multiplier is 0 or less, whatever the locator.
             If Trim(stContest(i).sLocat) <> "" And Len(Trim(stContest(i).sLocat)) > 2 Or rMolt <= 0 Then
@@ -436,7 +424,7 @@ Partial Public Class frmContasst
             End If
             ' Rows whose distance cannot be computed keep their previous lQRB and lQRBTot and add
             ' nothing to the running total.
-            If ifComputeQRB(sLocDa, stContest(i).sLocat, 0, rQrb, rGetMoltFactor(stContest(i).sMolt)) = 0 Then
+            If ifComputeQRB(sLocDa, stContest(i).sLocat, 0, rQrb, rMolt) = 0 Then
                 stContest(i).lQRB = rQrb
                 rQRBTot = rQRBTot + rQrb
                 stContest(i).lQRBTot = rQRBTot

@@ -4,10 +4,8 @@ Partial Public Class frmContasst
 
     Public Sub loadContestData(ByVal sFileName As String)
         On Error GoTo ferror
-        Dim s As String
         Dim iFn As Integer
         Dim rc As Integer
-        Dim iRc As Integer
         Dim sTmp As String
         Dim rTmp As Single
         ' Reset first so that a missing file leaves the record count at zero.
@@ -35,7 +33,7 @@ Partial Public Class frmContasst
             stContestData.rEndMolt = Val(LineInput(iFn))
             ' A stored multiplier below 1 is raised to 1, so a value of 0 or less read from the
             ' file is never kept.
-            If CType(stContestData.rEndMolt, Single) < 1 Then
+            If stContestData.rEndMolt < 1 Then
                 stContestData.rEndMolt = 1
             End If
 
@@ -83,7 +81,6 @@ ferror:
     '
     Public Sub SaveContestData(ByVal sFileName As String, ByVal iForce As Integer)
         On Error GoTo ferror
-        Dim s As String
         Dim iFn As Integer
         Dim rc As Integer
         Dim TmpStr As String

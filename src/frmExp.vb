@@ -312,7 +312,7 @@ ErrorHandler:
             '=================================================================================================
             sTemp = Trim(stContestLOG(i).sMhz)
             ' DecodeBand turns the frequency text from the log into the ADIF band value.
-            sTemp = (ADIF_BAS.DecodeBand(sTemp))
+            sTemp = ADIF_BAS.DecodeBand(sTemp)
             adifrec.BAND = sTemp
             '=================================================================================================
             'RSTd

@@ -220,7 +220,7 @@ ErrManageReadOptions:
     ''' </summary>
     Function ifEsportaCodiceExchange(ByRef sCodPExchUsed As String) As Boolean
 
-        Dim iRet, i As Integer
+        Dim i As Integer
         Dim bRet As Boolean = False
 
         ifEsportaCodiceExchange = bRet
@@ -272,7 +272,6 @@ ErrManageReadOptions:
 
         Dim i As Integer
         Dim sChr As String = ""
-        Dim sRet As String
         Dim sTmp As String = ""
 
         For i = 1 To Len(sString)
@@ -290,9 +289,7 @@ ErrManageReadOptions:
 
         Next i
 
-        sRet = sTmp
-
-        Return sRet
+        Return sTmp
 
     End Function
 
@@ -560,8 +557,6 @@ ErrManageManageSquareBonusCalc:
         Dim sCall, sDate, sTime, sNote, sLocat, sQrb, sMode, sRSTs As String
         Dim sMolt, sSentExch, sRSTd, sSPoint, sRProg, sPoint, sNoteLog As String
         Dim lWWL, lSPE, lPointWWL, lPointSPE, lTotWWL, lTotSPE, lTotPoint As Long
-        Dim lQSOCount As Long
-        Dim lMultNum As Long
         Dim iMoltCfgSave As Integer
         Dim lQRBTot As Long
         Dim iTot As Integer
@@ -585,7 +580,7 @@ ErrManageManageSquareBonusCalc:
         End If
 
         'Check filename di esportazione
-        If FileNameIsOk(sFileOut, ".EDI", "", "", "", "") <> -1 Then
+        If FileNameIsOk(sFileOut, ".EDI") <> -1 Then
             GoTo EndManageExecuteExport
         End If
 
